@@ -1,0 +1,66 @@
+Partial Class LM_Size
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TableLayoutPanel7 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents P3_Res_AccT As System.Windows.Forms.TextBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents P3_Res_CycT As System.Windows.Forms.TextBox
+    Friend WithEvents CT3 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents AT3 As System.Windows.Forms.Label
+    Friend WithEvents MVT3 As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents P3_Res_MVT As System.Windows.Forms.TextBox
+    Friend WithEvents MS3 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents P3_Res_MaxV As System.Windows.Forms.TextBox
+    Friend WithEvents PF3 As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents P3_Res_MaxF As System.Windows.Forms.TextBox
+    Friend WithEvents CF3 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents P3_Res_ContF As System.Windows.Forms.TextBox
+    Friend WithEvents P3_Panel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents P3_MNof As System.Windows.Forms.TextBox
+    Friend WithEvents P3_MFF As System.Windows.Forms.TextBox
+    Friend WithEvents P3_MSF As System.Windows.Forms.TextBox
+    Friend WithEvents P3_MAcc As System.Windows.Forms.TextBox
+    Friend WithEvents P3_MDT As System.Windows.Forms.TextBox
+    Friend WithEvents P3_ML As System.Windows.Forms.TextBox
+    Friend WithEvents P3_MS As System.Windows.Forms.TextBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents NOF3 As System.Windows.Forms.Label
+    Friend WithEvents FF3 As System.Windows.Forms.Label
+    Friend WithEvents SF3 As System.Windows.Forms.Label
+    Friend WithEvents ACC3 As System.Windows.Forms.Label
+    Friend WithEvents DT3 As System.Windows.Forms.Label
+    Friend WithEvents L3 As System.Windows.Forms.Label
+    Friend WithEvents S3 As System.Windows.Forms.Label
+
+    Friend WithEvents C1_Panel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents C1_MNof As System.Windows.Forms.TextBox
+    Friend WithEvents C1_MFF As System.Windows.Forms.TextBox
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents C1_MSF As System.Windows.Forms.TextBox
+    Friend WithEvents ACC4 As System.Windows.Forms.Label
+    Friend WithEvents C1_MAcc As System.Windows.Forms.TextBox
+    Friend WithEvents C1_MVT As System.Windows.Forms.TextBox
+    Friend WithEvents C1_MDT As System.Windows.Forms.TextBox
+    Friend WithEvents C1_ML As System.Windows.Forms.TextBox
+    Friend WithEvents C1_MS As System.Windows.Forms.TextBox
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents NOF4 As System.Windows.Forms.Label
+    Friend WithEvents FF4 As System.Windows.Forms.Label
+End Class
