@@ -58,6 +58,29 @@ Partial Public Class DD_Size
         Result
         Min_Power
         Min_Resist
+
+        ' The same rows under the names LM_Size gives them. Last is one past Min_Resist; keep it
+        ' the highest value when adding members.
+        PeakForce = Peak_force
+        ContinuousForce = Cont_force
+        PeakCurrent = Peak_current
+        ContinuousCurrent = Cont_current
+        ForceConstant = F_Constant
+        PeakCurrentInLinearRange = Peak_Current_In_Linear_Range
+        Induct = Inductance
+        BEMF = BEMF_constant
+        Mass = Rotor_Inertia
+        PolePitch = Poles
+        ThermalResistant = Thermal_Resistant
+        Req_PeakCur = Imax_rq
+        Req_ContCur = Icont_rq
+        Req_Voltage = V_rq
+        Result_PeakForce = Check_Peak_Force
+        Result_ContForce = Check_Cont_Force
+        Result_PeakCur = Check_Peak_Cur
+        Result_ContCur = Check_Cont_Cur
+        Result_Voltage = Check_Vtg
+        Last = Min_Resist + 1
     End Enum
 
     ''' <summary>

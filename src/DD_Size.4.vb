@@ -6,43 +6,6 @@ Partial Public Class DD_Size
     '  0 Winding         1 Peak Force      2 Continuous Force    3 Peak Current       4 Continuous Current
     '  5 Force Constant  6 Peak current in linear range        7 Resist            8 Induct   (9 BEMF)
     ' 10 Mass           11 Pole Pitch     12 Thermal Resistant    13 Temp
-    Enum 資料屬性
-        Winding = 0
-        PeakForce = 1
-        ContinuousForce = 2
-        PeakCurrent = 3
-        ContinuousCurrent = 4
-        ForceConstant = 5
-        PeakCurrentInLinearRange = 6
-        Resist = 7
-        Induct = 8
-        BEMF = 9
-        Mass = 10
-        PolePitch = 11
-        ThermalResistant = 12
-        Temperature = 13
-
-        ' Chart Data
-        Req_PeakCur = 14
-        Req_ContCur = 15
-        Req_Voltage = 16
-        Result_PeakForce = 17
-        Result_ContForce = 18
-        Result_PeakCur = 19
-        Result_ContCur = 20
-        Result_Voltage = 21
-
-
-        Result = 22
-        Min_Power = 23
-        Min_Resist = 24
-
-        ''' <summary>
-        ''' Last is one past Min_Resist; keep it the highest value when adding members.
-        ''' </summary>
-        Last = 25
-
-    End Enum
 
     ''' <summary>
     ''' Btn_Loading must already hold the pressed L button before the calculator is hidden, because
@@ -132,7 +95,7 @@ Public Class Lib_MomentType
                 Exit Sub
             Case Formula.Disc, Formula.Shift_Disc
                 Cal_Disc(OB)
-            Case Formula.HollowDisc, Formula.Shift_HollowCylinder   ' 一樣的算法
+            Case Formula.HollowDisc, Formula.Shift_HollowDisc
                 Cal_HollowDisc(OB)
             Case Formula.Rectangle, Formula.Shift_Rectangle
                 Cal_Rectangle(OB)
@@ -140,7 +103,7 @@ Public Class Lib_MomentType
                 Cal_Ring(OB)
             Case Formula.Cylinder, Formula.Shift_Cylinder
                 Cal_Cylinder(OB)
-            Case Formula.HollowCylinder
+            Case Formula.HollowCylinder, Formula.Shift_HollowCylinder
                 Cal_HollowCylinder(OB)
             ' Pure parallel-axis term: only m and Re are read, so the shape fields are ignored.
             Case Formula.Shift_Any                             ' Shift 03/05 改寫(只有一種,所以Type不重要)

@@ -39,6 +39,19 @@ Partial Public Class LM_Size
         Min_Resist         '25 = ohm/m
 
         Last               '26
+
+        ' The names ADD_DG_IR uses for the same rows.
+        Peak_Force = PeakForce
+        Cont_Force = ContinuousForce
+        Peak_Current = PeakCurrent
+        Cont_Current = ContinuousCurrent
+        Kf = ForceConstant
+        Lin_Range_PC = PeakCurrentInLinearRange
+        Resistant = Resist
+        Inductant = Induct
+        Pole_Pitch = PolePitch
+        Max_T_Resist = ThermalResistant
+        Attraction_Force = AttractionForce
     End Enum
 
     Public Enum 運動條件
@@ -55,7 +68,7 @@ Partial Public Class LM_Size
     ''' area equal the stroke: Stroke 0.3 and MoveT 0.2 give a peak of 3. T(0) and S(0) stay 0 from
     ''' the array defaults.
     ''' </summary>
-    Private Sub Plot_PTP(ByRef Chart As DataVisualization.Charting.Chart, Stroke As Single, DT As Single, MoveT As Single) 'PTP曲線
+    Friend Shared Sub Plot_PTP(ByRef Chart As DataVisualization.Charting.Chart, Stroke As Single, DT As Single, MoveT As Single) 'PTP曲線
         Dim T(0 To 7), S(0 To 7) As Single
         T(1) = DT / 2 : S(1) = 0
         T(2) = MoveT / 2 + DT / 2 : S(2) = 2 * Stroke / MoveT
@@ -74,7 +87,7 @@ Partial Public Class LM_Size
     ''' Trapezoidal profile with peak speed Acc*AccT (Acc 10 and AccT 0.05 give 0.5), held for CT.
     ''' One cycle lasts 4*AccT + 2*CT + 2*DT.
     ''' </summary>
-    Private Sub Plot_Curise(ByVal Chart As DataVisualization.Charting.Chart, ByVal Acc As Single, ByVal AccT As Single, ByVal DT As Single, ByVal CT As Single) '定速曲線
+    Friend Shared Sub Plot_Curise(ByVal Chart As DataVisualization.Charting.Chart, ByVal Acc As Single, ByVal AccT As Single, ByVal DT As Single, ByVal CT As Single) '定速曲線
         Dim T(0 To 9), S(0 To 9) As Single
         T(0) = 0 : S(0) = 0
         T(1) = T(0) + DT / 2 : S(1) = 0
@@ -121,7 +134,7 @@ Partial Public Class LM_Size
         Pic = TakeScreenShot(Me)
         SaveFileDialog1.ShowDialog()
     End Sub
-    Private Function TakeScreenShot(ByVal Control As Control) As Bitmap
+    Friend Shared Function TakeScreenShot(ByVal Control As Control) As Bitmap
         Dim Picture As New Bitmap(Control.Width,
                                   Control.Height)
         Control.DrawToBitmap(Picture, _

@@ -14,7 +14,7 @@ Public Class Text_Limit
     ''' Call from a KeyPress handler. Digits always pass; returns True only for Enter, which is also
     ''' swallowed.
     ''' </summary>
-    Public Function KeyPress(ByRef sender As System.Object, ByRef e As System.Windows.Forms.KeyPressEventArgs, ByVal Minus As Boolean, ByVal Dot As Boolean, ByVal ColorChange As Boolean) As Boolean
+    Public Function KeyPress(ByRef sender As System.Object, ByRef e As System.Windows.Forms.KeyPressEventArgs, Optional ByVal Minus As Boolean = False, Optional ByVal Dot As Boolean = False, Optional ByVal ColorChange As Boolean = False) As Boolean
 
         Dim Txt As TextBox = sender
 
@@ -175,7 +175,7 @@ Public Class Text_Limit
     ''' <summary>
     ''' Fails only on empty text, painting it red when ColorChange is set; any other text passes.
     ''' </summary>
-    Public Function CheckNullZero(ByRef sender As System.Object, ByVal ChkZero As Boolean, ByVal ColorChange As Boolean) As Boolean
+    Public Function CheckNullZero(ByRef sender As System.Object, Optional ByVal ChkZero As Boolean = False, Optional ByVal ColorChange As Boolean = False) As Boolean
 
         Dim Txt As TextBox = sender
 
