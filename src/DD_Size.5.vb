@@ -17,7 +17,7 @@ Partial Public Class DD_Size
             Call Plot_PTP(V1_Chart, V1_MS.Text, V1_MDT.Text, V1_Res_MVT.Text)
             Call CompareMotor(DG_DD, V1_Res_MaxF.Text, V1_Res_ContF.Text, V1_Res_MaxV.Text * 2 * Math.PI, txtDVP.Text, txtDPC.Text, txtDRC.Text, 小數點位數)
             Call CompareMotor(DG_DR, V1_Res_MaxF.Text, V1_Res_ContF.Text, V1_Res_MaxV.Text * 2 * Math.PI, txtDVP.Text, txtDPC.Text, txtDRC.Text, 小數點位數)
-            Call Cal_AllRegan()
+            Call Cal_AllRegan(運動條件.Ver)
         End If
     End Sub
     Private Sub Cal_V1(ByVal Load As Single, ByVal Stroke As Single, ByVal DT As Single, ByVal CT As Single, ByVal Angle As Single, ByRef Safety As Single, ByVal Friction As Single, ByVal NoF As UInt32, ByVal 小數點 As Integer)
@@ -116,8 +116,12 @@ Partial Public Class DD_Size
 #End Region
 
 #Region "Motor check"
-    Private Sub Cal_AllRegan()
-        Dim i As Integer = TabControl1.SelectedIndex
+    ''' <summary>
+    ''' Regeneration for the selected tab, or for the tab given: the Vertical tab is removed at load,
+    ''' so its Enter names itself.
+    ''' </summary>
+    Private Sub Cal_AllRegan(Optional ByVal i As Integer = -1)
+        If i < 0 Then i = TabControl1.SelectedIndex
         Call Cal_ReganResistence(DG_DD, Loading(i).Text, AccT(i).Text, Res_MaxF(i).Text, Res_MaxV(i).Text, txtDVP.Text, TxtRGpower.Text, TxtRGr.Text, TxtRGav.Text, TxtRGc.Text, SafetyFactor(i).Text)
         Call Cal_ReganResistence(DG_DR, Loading(i).Text, AccT(i).Text, Res_MaxF(i).Text, Res_MaxV(i).Text, txtDVP.Text, TxtRGpower.Text, TxtRGr.Text, TxtRGav.Text, TxtRGc.Text, SafetyFactor(i).Text)
     End Sub

@@ -5,6 +5,7 @@ Imports MotoSizing
 Public Class StartTests
     <Test>
     Public Sub J1_the_program_starts_with_main_which_loads_the_catalogue_and_the_language()
+        MotoSizing.My.MyProject.Forms.main = Nothing
         Dim app = MotoSizing.My.MyProject.Application
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
         app.GetType().GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)
