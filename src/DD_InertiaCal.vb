@@ -35,7 +35,7 @@ Public Class DD_InertiaCal
                 Total -= OB.I * OB.pcs
             End If
         Next
-        Txt_Total.Text = Total
+        Txt_Total.Text = Math.Round(Total, 6) ' 1 kg·mm² is the smallest step of the parts
         Calculating = False
     End Sub
 

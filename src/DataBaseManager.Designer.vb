@@ -94,7 +94,6 @@ Partial Class DataBaseManager
         'DG_Motor
         '
         Me.DG_Motor.AllowUserToResizeRows = False
-        Me.DG_Motor.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DG_Motor.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
         Me.DG_Motor.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DG_Motor.Dock = System.Windows.Forms.DockStyle.Fill

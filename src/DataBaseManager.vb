@@ -24,6 +24,8 @@ Public Class DataBaseManager
         '清除和資料綁定
         DG.DataSource = Nothing
         DG.DataSource = s
+        ' Set once the columns are bound: Mono's grid fails sizing columns to their cells while it binds.
+        DG.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
         DG.DataBindings.DefaultDataSourceUpdateMode = DataSourceUpdateMode.OnValidation
         '強制設定顏色
         For i = 0 To DG.ColumnCount - 1
@@ -224,12 +226,12 @@ Public Class DataBaseManager
                     ' String columns take the text as it is. Other columns take it only if
                     ' IsNumeric accepts it; rejected text is listed and the cell keeps its old
                     ' value.
-                    Select Case dgvCell.ValueType
+                    Select Case dgvCell.OwningColumn.ValueType
                         Case GetType(String)
                             dgvCell.Value = MSG
                         Case Else
                             If IsNumeric(MSG) Then
-                                dgvCell.Value = MSG
+                                dgvCell.Value = Convert.ChangeType(MSG, dgvCell.OwningColumn.ValueType)
                             Else
                                 WrongDataFormat += "ErrorData : " & MSG.ToString & " " & vbNewLine
 

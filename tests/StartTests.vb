@@ -41,4 +41,17 @@ Public Class StartTests
             Environment.CurrentDirectory = before
         End Try
     End Sub
+
+    <Test>
+    Public Sub J3_the_language_chosen_on_main_opens_the_next_window_in_that_language()
+        Dim m = StartMain()
+        m.Combo_Lang.SelectedIndex = main.LangType.ja_JP
+        m.Button2.PerformClick()
+        Try
+            Assert.That({m.DD_SizeForm.S1.Text, m.DD_SizeForm.Tool5.Text}, [Is].EqualTo({"回転角度", "スクリーンショット"}))
+        Finally
+            m.DD_SizeForm.Close()
+            m.Combo_Lang.SelectedIndex = main.LangType.Eng
+        End Try
+    End Sub
 End Class
