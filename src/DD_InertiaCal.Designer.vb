@@ -23,8 +23,8 @@ Partial Class DD_InertiaCal
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.DG_Parts = New System.Windows.Forms.DataGridView()
-        Me.Col_Operation = New System.Windows.Forms.DataGridViewComboBoxColumn()
-        Me.Col_Type = New System.Windows.Forms.DataGridViewComboBoxColumn()
+        Me.Col_Operation = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Col_Type = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Col_m = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Col_RR = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Col_r = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -34,34 +34,40 @@ Partial Class DD_InertiaCal
         Me.Col_L = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Col_pcs = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Col_I = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.Cmb_Operation = New System.Windows.Forms.ComboBox()
+        Me.Cmb_Type = New System.Windows.Forms.ComboBox()
+        Me.Btn_Add = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Txt_Total = New System.Windows.Forms.TextBox()
         Me.Btn_OK = New System.Windows.Forms.Button()
         CType(Me.DG_Parts, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Panel2.SuspendLayout()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
         'DG_Parts
         '
+        Me.DG_Parts.AllowUserToAddRows = False
         Me.DG_Parts.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.DG_Parts.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Col_Operation, Me.Col_Type, Me.Col_m, Me.Col_RR, Me.Col_r, Me.Col_Re, Me.Col_a, Me.Col_b, Me.Col_L, Me.Col_pcs, Me.Col_I})
         Me.DG_Parts.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.DG_Parts.Location = New System.Drawing.Point(0, 0)
+        Me.DG_Parts.Location = New System.Drawing.Point(0, 40)
         Me.DG_Parts.Name = "DG_Parts"
-        Me.DG_Parts.Size = New System.Drawing.Size(784, 221)
+        Me.DG_Parts.Size = New System.Drawing.Size(784, 181)
         Me.DG_Parts.TabIndex = 0
         '
         'Col_Operation
         '
         Me.Col_Operation.HeaderText = "Operation"
-        Me.Col_Operation.Items.AddRange(New Object() {"Add", "Minus"})
+        Me.Col_Operation.ReadOnly = True
         Me.Col_Operation.Name = "Col_Operation"
         '
         'Col_Type
         '
         Me.Col_Type.HeaderText = "Formula"
-        Me.Col_Type.Items.AddRange(New Object() {"Manual", "Disc", "HollowDisc", "Rectangle", "Ring", "Cylinder", "HollowCylinder", "Shift_Any", "Shift_Disc", "Shift_HollowDisc", "Shift_Rectangle", "Shift_Cylinder", "Shift_HollowCylinder"})
+        Me.Col_Type.ReadOnly = True
         Me.Col_Type.Name = "Col_Type"
         '
         'Col_m
@@ -109,6 +115,44 @@ Partial Class DD_InertiaCal
         Me.Col_I.HeaderText = "I (kg*m^2)"
         Me.Col_I.Name = "Col_I"
         '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.Cmb_Operation)
+        Me.Panel2.Controls.Add(Me.Cmb_Type)
+        Me.Panel2.Controls.Add(Me.Btn_Add)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel2.Location = New System.Drawing.Point(0, 0)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(784, 40)
+        Me.Panel2.TabIndex = 4
+        '
+        'Cmb_Operation
+        '
+        Me.Cmb_Operation.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cmb_Operation.Items.AddRange(New Object() {"Add", "Minus"})
+        Me.Cmb_Operation.Location = New System.Drawing.Point(12, 9)
+        Me.Cmb_Operation.Name = "Cmb_Operation"
+        Me.Cmb_Operation.Size = New System.Drawing.Size(100, 24)
+        Me.Cmb_Operation.TabIndex = 0
+        '
+        'Cmb_Type
+        '
+        Me.Cmb_Type.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cmb_Type.Items.AddRange(New Object() {"Manual", "Disc", "HollowDisc", "Rectangle", "Ring", "Cylinder", "HollowCylinder", "Shift_Any", "Shift_Disc", "Shift_HollowDisc", "Shift_Rectangle", "Shift_Cylinder", "Shift_HollowCylinder"})
+        Me.Cmb_Type.Location = New System.Drawing.Point(118, 9)
+        Me.Cmb_Type.Name = "Cmb_Type"
+        Me.Cmb_Type.Size = New System.Drawing.Size(180, 24)
+        Me.Cmb_Type.TabIndex = 1
+        '
+        'Btn_Add
+        '
+        Me.Btn_Add.Location = New System.Drawing.Point(304, 7)
+        Me.Btn_Add.Name = "Btn_Add"
+        Me.Btn_Add.Size = New System.Drawing.Size(100, 26)
+        Me.Btn_Add.TabIndex = 2
+        Me.Btn_Add.Text = "Add part"
+        Me.Btn_Add.UseVisualStyleBackColor = True
+        '
         'Panel1
         '
         Me.Panel1.Controls.Add(Me.Label1)
@@ -152,19 +196,21 @@ Partial Class DD_InertiaCal
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(784, 261)
         Me.Controls.Add(Me.DG_Parts)
+        Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Panel1)
         Me.Name = "DD_InertiaCal"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Inertia"
         CType(Me.DG_Parts, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Panel2.ResumeLayout(False)
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents DG_Parts As System.Windows.Forms.DataGridView
-    Friend WithEvents Col_Operation As System.Windows.Forms.DataGridViewComboBoxColumn
-    Friend WithEvents Col_Type As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents Col_Operation As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Type As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Col_m As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Col_RR As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Col_r As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -174,6 +220,10 @@ Partial Class DD_InertiaCal
     Friend WithEvents Col_L As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Col_pcs As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Col_I As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Cmb_Operation As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_Type As System.Windows.Forms.ComboBox
+    Friend WithEvents Btn_Add As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Txt_Total As System.Windows.Forms.TextBox

@@ -7,18 +7,11 @@ Public Class DD_InertiaCal
     Dim Lib_Moment As New Lib_MomentType
     Dim Calculating As Boolean = False
 
-    Private Sub DG_Parts_DefaultValuesNeeded(sender As Object, e As DataGridViewRowEventArgs) Handles DG_Parts.DefaultValuesNeeded
-        e.Row.Cells(Col_Operation.Index).Value = Lib_MomentType.Add_Minus.Add.ToString
-        e.Row.Cells(Col_Type.Index).Value = Lib_MomentType.Formula.Manual.ToString
-        e.Row.Cells(Col_pcs.Index).Value = 1
-    End Sub
-
     Private Sub DG_Parts_Changed(sender As Object, e As EventArgs) Handles DG_Parts.CellValueChanged, DG_Parts.RowsRemoved
         If Calculating Then Exit Sub
         Calculating = True
         Dim Total As Single = 0
         For Each Row As DataGridViewRow In DG_Parts.Rows
-            If Row.IsNewRow OrElse IsNothing(Row.Cells(Col_Type.Index).Value) Then Continue For
             Dim OB As New Lib_MomentType.Moment_Object
             OB.Operation = [Enum].Parse(GetType(Lib_MomentType.Add_Minus), Row.Cells(Col_Operation.Index).Value)
             OB.Type = [Enum].Parse(GetType(Lib_MomentType.Formula), Row.Cells(Col_Type.Index).Value)
@@ -36,6 +29,21 @@ Public Class DD_InertiaCal
             End If
         Next
         Txt_Total.Text = Math.Round(Total, 6) ' 1 kg·mm² is the smallest step of the parts
+        Calculating = False
+    End Sub
+
+    Private Sub DD_InertiaCal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Cmb_Operation.SelectedIndex = Lib_MomentType.Add_Minus.Add
+        Cmb_Type.SelectedIndex = Lib_MomentType.Formula.Disc
+    End Sub
+
+    ''' <summary>
+    ''' A new part of the chosen operation and formula, one piece; its sizes are typed in its row.
+    ''' </summary>
+    Private Sub Btn_Add_Click(sender As Object, e As EventArgs) Handles Btn_Add.Click
+        ' The row's cells are filled one by one; the total waits for the whole row.
+        Calculating = True
+        DG_Parts.Rows.Add(Cmb_Operation.Text, Cmb_Type.Text, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1)
         Calculating = False
     End Sub
 

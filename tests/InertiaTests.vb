@@ -6,18 +6,15 @@ Public Class InertiaTests
         dd.L1.PerformClick()
         Dim cal = Application.OpenForms.OfType(Of DD_InertiaCal).Single
         Dim g = cal.DG_Parts
-        Dim disc = g.Rows(g.Rows.Add())
-        disc.Cells(cal.Col_Operation.Index).Value = "Add"
-        disc.Cells(cal.Col_Type.Index).Value = "Disc"
-        disc.Cells(cal.Col_m.Index).Value = "2"
-        disc.Cells(cal.Col_RR.Index).Value = "100"
-        disc.Cells(cal.Col_pcs.Index).Value = "1"
+        cal.Btn_Add.PerformClick()
+        g.Rows(0).Cells(cal.Col_m.Index).Value = "2"
+        g.Rows(0).Cells(cal.Col_RR.Index).Value = "100"
         Assert.That(cal.Txt_Total.Text, [Is].EqualTo("0.01"))
-        Dim hole = g.Rows(g.Rows.Add())
-        hole.Cells(cal.Col_Operation.Index).Value = "Minus"
-        hole.Cells(cal.Col_Type.Index).Value = "Manual"
-        hole.Cells(cal.Col_I.Index).Value = "0.001"
-        hole.Cells(cal.Col_pcs.Index).Value = "2"
+        cal.Cmb_Operation.SelectedItem = "Minus"
+        cal.Cmb_Type.SelectedItem = "Manual"
+        cal.Btn_Add.PerformClick()
+        g.Rows(1).Cells(cal.Col_I.Index).Value = "0.001"
+        g.Rows(1).Cells(cal.Col_pcs.Index).Value = "2"
         Assert.That(cal.Txt_Total.Text, [Is].EqualTo("0.008"))
         cal.Btn_OK.PerformClick()
         Assert.That(cal.Visible, [Is].False)
