@@ -137,10 +137,11 @@ Partial Public Class LM_Size
     Friend Shared Function TakeScreenShot(ByVal Control As Control) As Bitmap
         Dim Picture As New Bitmap(Control.Width,
                                   Control.Height)
-        Control.DrawToBitmap(Picture, _
-                             New Rectangle(0, 0, _
-                             Control.Width, _
-                             Control.Height))
+        ' The window is copied from the screen where it stands: Mono's DrawToBitmap paints the form
+        ' alone, without its controls.
+        Using G As Graphics = Graphics.FromImage(Picture)
+            G.CopyFromScreen(Control.Location, Point.Empty, Picture.Size)
+        End Using
         Return Picture
     End Function
     Private Sub SaveFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk

@@ -136,9 +136,11 @@ Public Class DDTests
         Assert.That(dd.Tool_DataBase.Visible, [Is].False)
         Dim file = Path.Combine(Environment.CurrentDirectory, "dd_shot.bmp")
         WhenDialogOpens(Sub(f) AnswerFileDialog(f, file))
+        Application.DoEvents()
         dd.Tool5.PerformClick()
         Using shot As New Bitmap(file)
             Assert.That(shot.Size, [Is].EqualTo(dd.Size))
+            Assert.That(Shows(shot, Color.Gold), "the grid's gold caption column is in the picture")
         End Using
         ' Mono's file dialog hangs making thumbnails when its folder holds a picture.
         IO.File.Delete(file)

@@ -206,9 +206,11 @@ Public Class LMTests
     <Test> Public Sub J14_the_screenshot_is_saved_to_the_chosen_file()
         Dim file = Path.Combine(Environment.CurrentDirectory, "lm_shot.bmp")
         WhenDialogOpens(Sub(f) AnswerFileDialog(f, file))
+        Application.DoEvents()
         lm.Tool5.PerformClick()
         Using shot As New Bitmap(file)
             Assert.That(shot.Size, [Is].EqualTo(lm.Size))
+            Assert.That(Shows(shot, Color.Gold), "the grid's gold caption column is in the picture")
         End Using
         ' Mono's file dialog hangs making thumbnails when its folder holds a picture.
         IO.File.Delete(file)

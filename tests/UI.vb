@@ -65,6 +65,15 @@ Friend Module UI
         controls.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
     End Sub
 
+    Function Shows(picture As Bitmap, colour As Color) As Boolean
+        For x = 0 To picture.Width - 1 Step 3
+            For y = 0 To picture.Height - 1 Step 3
+                If picture.GetPixel(x, y).ToArgb = colour.ToArgb Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
     Function AllControls(parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function
