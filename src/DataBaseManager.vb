@@ -20,7 +20,6 @@ Public Class DataBaseManager
         Set_DG(DG_Motor, MD_Table)
     End Sub
     Private Sub Set_DG(ByRef DG As DataGridView, s As ComponentModel.BindingList(Of MotorData.MotorData2))
-        DG.AutoSize = True                                                      'datagird 自動調整
         '清除和資料綁定
         DG.DataSource = Nothing
         DG.DataSource = s
