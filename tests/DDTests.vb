@@ -17,10 +17,6 @@ Public Class DDTests
         Return Enumerable.Range(13, 12).Select(Function(r) Cell(dd.DG_DR, r, dd.DG_DR.Columns(motor).Index)).ToArray
     End Function
 
-    Private Function Boxes(ParamArray list() As TextBox) As String()
-        Return list.Select(Function(b) b.Text).ToArray
-    End Function
-
     Private Sub Enter_PTP1(stroke As String)
         Enter(dd.P1_MS, stroke, dd.P1_MVT, "0.5", dd.P1_MDT, "0.2", dd.P1_MSF, "1", dd.P1_MFF, "0", dd.P1_ML, "0.01")
     End Sub

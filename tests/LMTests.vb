@@ -17,10 +17,6 @@ Public Class LMTests
         Return Enumerable.Range(14, 12).Select(Function(r) Cell(dg, r, dg.Columns(motor).Index)).ToArray
     End Function
 
-    Private Function Boxes(ParamArray list() As TextBox) As String()
-        Return list.Select(Function(b) b.Text).ToArray
-    End Function
-
     Private Function Peak(chart As DataVisualization.Charting.Chart) As Double
         Return chart.Series(0).Points.Max(Function(p) p.YValues(0))
     End Function

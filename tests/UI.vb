@@ -42,6 +42,10 @@ Friend Module UI
         GetType(Control).GetMethod("OnKeyDown", Flags).Invoke(target, {New KeyEventArgs(keys)})
     End Sub
 
+    Function Boxes(ParamArray list() As TextBox) As String()
+        Return list.Select(Function(b) b.Text).ToArray
+    End Function
+
     Function Cell(dg As DataGridView, row As Integer, column As Integer) As String
         Return CStr(dg.Rows(row).Cells(column).Value)
     End Function
