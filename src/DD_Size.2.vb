@@ -59,6 +59,11 @@ Partial Public Class DD_Size
         Min_Power
         Min_Resist
 
+        ' ----------------------------------------------------------------------------- Chart Enum
+        ' 資料結構跟 Excel 相同
+        '  0 Winding         1 Peak Force      2 Continuous Force    3 Peak Current       4 Continuous Current
+        '  5 Force Constant  6 Peak current in linear range        7 Resist            8 Induct   (9 BEMF)
+        ' 10 Mass           11 Pole Pitch     12 Thermal Resistant    13 Temp
         ' The same rows under the names LM_Size gives them. Last is one past Min_Resist; keep it
         ' the highest value when adding members.
         PeakForce = Peak_force

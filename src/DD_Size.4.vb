@@ -1,12 +1,6 @@
 Partial Public Class DD_Size
     Inherits System.Windows.Forms.Form
 
-    ' ----------------------------------------------------------------------------- Chart Enum
-    ' 資料結構跟 Excel 相同
-    '  0 Winding         1 Peak Force      2 Continuous Force    3 Peak Current       4 Continuous Current
-    '  5 Force Constant  6 Peak current in linear range        7 Resist            8 Induct   (9 BEMF)
-    ' 10 Mass           11 Pole Pitch     12 Thermal Resistant    13 Temp
-
     ''' <summary>
     ''' Btn_Loading must already hold the pressed L button before the calculator is hidden, because
     ''' its Name picks the target box; any other name changes nothing.

@@ -11,37 +11,18 @@ Imports System.Windows.Forms
 Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Enum ChartDashStyle
-        NotSet
-        Dash
-        DashDot
-        DashDotDot
-        Dot
         Solid
     End Enum
 
     Public Enum IntervalAutoMode
-        FixedCount
         VariableCount
     End Enum
 
     Public Enum DateTimeIntervalType
-        Auto
-        Number
-        Years
-        Months
-        Weeks
-        Days
-        Hours
-        Minutes
         Seconds
-        Milliseconds
-        NotSet
     End Enum
 
     Public Enum SeriesChartType
-        Point
-        FastPoint
-        Bubble
         Line
     End Enum
 
