@@ -90,7 +90,7 @@ Public Class DataBaseTests
                             message = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm").GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
                             f.Close()
                         End Sub)
-        KeyDown(db.DG_Motor, Keys.Control Or Keys.V)
+        PreviewKeyDown(db.DG_Motor, Keys.Control Or Keys.V)
         Try
             Assert.That({row.ContForce, row.PeakForce, nextRow.ContForce, nextRow.PeakForce}, [Is].EqualTo({7, 8, 9, keep(3)}))
             Assert.That(message, Does.Contain("ErrorData : x"))

@@ -38,8 +38,8 @@ Friend Module UI
         GetType(Control).GetMethod("OnKeyPress", Flags).Invoke(box, {New KeyPressEventArgs(key)})
     End Sub
 
-    Sub KeyDown(target As Control, keys As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Flags).Invoke(target, {New KeyEventArgs(keys)})
+    Sub PreviewKeyDown(target As Control, keys As Keys)
+        GetType(Control).GetMethod("OnPreviewKeyDown", Flags).Invoke(target, {New PreviewKeyDownEventArgs(keys)})
     End Sub
 
     Function Boxes(ParamArray list() As TextBox) As String()
