@@ -450,6 +450,7 @@ Partial Public Class DD_Size
         AddHandler PW.ChageMode, AddressOf MasterMode
         PW.ShowDialog()
         RemoveHandler PW.ChageMode, AddressOf MasterMode
+        PW.Dispose()
 
     End Sub
 

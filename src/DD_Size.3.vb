@@ -221,7 +221,7 @@ Partial Public Class DD_Size
         Call TxtLim.KeyPress(sender, e, , True, True)
         If e.KeyChar = Chr(13) Then
             If TxtLim.CheckNullZero(sender, , True) = False Then Exit Sub
-            If C2_AccT.Text = 0 AndAlso C2_MaxV.Text = 0 Then C2_AccT.BackColor = Color.Red : C2_MaxV.BackColor = Color.Red : Exit Sub : Else : Call TxtLim.TextWhite(C2_Panel)
+            If C2_AccT.Text = 0 OrElse C2_MaxV.Text = 0 Then C2_AccT.BackColor = Color.Red : C2_MaxV.BackColor = Color.Red : Exit Sub : Else : Call TxtLim.TextWhite(C2_Panel)
             Dim Check As Boolean = Cal_Cruise2(C2_ML.Text, C2_MS.Text, C2_MDT.Text, C2_AccT.Text, C2_MaxV.Text * 2 * Math.PI, C2_MSF.Text, C2_MFF.Text, 1, 小數點位數)
             If Check = True Then
                 ' Reads back the rounded acceleration that Cal_Cruise2 wrote, so it must follow

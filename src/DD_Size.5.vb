@@ -69,6 +69,8 @@ Partial Public Class DD_Size
         If DG_DR.Rows(資料屬性.V_rq).Cells(1).Value = Nothing Then Exit Sub
         Call Compare_Driver(DG_DD, txtDVP.Text, txtDPC.Text, txtDRC.Text)
         Call Compare_Driver(DG_DR, txtDVP.Text, txtDPC.Text, txtDRC.Text)
+        ' Vacuum changes the torque limits too; the tab's results are checked again in full.
+        Call TabControl1_SelectedIndexChanged(TabControl1, e)
         Call TabKeyPressTrigger()
     End Sub
 
@@ -231,17 +233,19 @@ Partial Public Class DD_Size
     End Sub
 
     ''' <summary>
-    ''' Redoes the drive checks only; the motor torque checks do not depend on the drive.
+    ''' Redoes the drive checks only; the motor torque checks do not depend on the drive. The
+    ''' current checks keep the motor's own rating, as in CompareMotor.
     ''' </summary>
     Private Sub Compare_Driver(DG As DataGridView, DriveV As Single, DriveMaxI As Single, DriveContI As Single)
+        Dim Derating As Single = If(chkVacuum.Checked, 0.5, 1)
         For I = 1 To DG.ColumnCount - 1
             If DG.Rows(資料屬性.Check_Peak_Force).Cells(I).Value = "NG" OrElse DG.Rows(資料屬性.Check_Cont_Force).Cells(I).Value = "NG" Then
                 DG.Rows(資料屬性.Result).Cells(I).Value = "NG"
             Else
                 DG.Rows(資料屬性.Result).Cells(I).Value = "OK"
             End If
-            Call SetCheck(DG, 資料屬性.Check_Peak_Cur, I, DriveMaxI > DG.Rows(資料屬性.Imax_rq).Cells(I).Value)
-            Call SetCheck(DG, 資料屬性.Check_Cont_Cur, I, DriveContI > DG.Rows(資料屬性.Icont_rq).Cells(I).Value)
+            Call SetCheck(DG, 資料屬性.Check_Peak_Cur, I, DriveMaxI > DG.Rows(資料屬性.Imax_rq).Cells(I).Value AndAlso DG.Rows(資料屬性.Imax_rq).Cells(I).Value <= DG.Rows(資料屬性.Peak_current).Cells(I).Value * Derating)
+            Call SetCheck(DG, 資料屬性.Check_Cont_Cur, I, DriveContI > DG.Rows(資料屬性.Icont_rq).Cells(I).Value AndAlso DG.Rows(資料屬性.Icont_rq).Cells(I).Value <= DG.Rows(資料屬性.Cont_current).Cells(I).Value * Derating)
             Call SetCheck(DG, 資料屬性.Check_Vtg, I, DriveV > DG.Rows(資料屬性.V_rq).Cells(I).Value)
         Next
         Call ShowOK_NG(DG)
@@ -289,6 +293,7 @@ Partial Public Class DD_Size
         ' The form is captured before the dialog opens; FileOk saves it.
         Pic = LM_Size.TakeScreenShot(Me)
         SaveFileDialog1.ShowDialog()
+        Pic.Dispose()
     End Sub
 
     Private Sub SaveFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk

@@ -75,56 +75,61 @@ Public Class DataBaseManager
             Dim MID As String = IO.Path.GetExtension(FilePath)
             ' Files with any other extension are ignored without a message.
             If MID.ToUpper = ".TXT" Then
-                Dim inAddList As List(Of MotorData.MotorData2) = Get_MotorData_FormFile(FilePath)
-                ' Items added to the BindingList show in the grid at once, because the grid is
-                ' bound to this list.
-                CombineList(MD_Table, inAddList)
+                Try
+                    Dim inAddList As List(Of MotorData.MotorData2) = Get_MotorData_FormFile(FilePath)
+                    ' Items added to the BindingList show in the grid at once, because the grid is
+                    ' bound to this list.
+                    CombineList(MD_Table, inAddList)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                End Try
             End If
         Else
             MessageBox.Show("Save Fail: Error Path")
         End If
     End Sub
     Private Function Get_MotorData_FormFile(Path As String) As List(Of MotorData.MotorData2)
-        Dim MStream As New IO.StreamReader(Path)
-        Dim TempRecord As String
-        Dim TempList As New List(Of MotorData.MotorData2)
-        Dim MDS2 As MotorData.MotorData2
-        ' Peek returns -1 at the end of the file, which ends the loop.
-        Do While MStream.Peek > 0
-            TempRecord = MStream.ReadLine()
-            Dim s() As String = TempRecord.Split(vbTab)
-            ' Only lines with exactly 18 tab-separated fields are read; other lines are skipped
-            ' without notice.
-            If s.Count = 18 Then
-                MDS2 = New MotorData.MotorData2
-                With MDS2
-                    .MType = s(0)
-                    .Name = s(1)
-                    .WType = s(2)
-                    ' CType throws if a field is not a number, and nothing here catches it, so one
-                    ' bad field stops the whole import.
-                    .ContForce = CType(s(3), Single)
-                    .PeakForce = CType(s(4), Single)
-                    .MotorL = CType(s(5), Single)
-                    .MotorWight = CType(s(6), Single)
-                    .MagneticWight = CType(s(7), Single)
-                    .PolePitch = CType(s(8), Single)
-                    .ThermalResistant = CType(s(9), Single)
-                    .AttractionForce = CType(s(10), Single)
-                    .ConCur = CType(s(11), Single)
-                    .PeakCur = CType(s(12), Single)
-                    .BEMF = CType(s(13), Single)
-                    .Resistant = CType(s(14), Single)
-                    .Induct = CType(s(15), Single)
-                    .PeakCurrentInLinearRange = CType(s(16), Single)
-                    .F_Constant_Ratio = CType(s(17), Single)
-                End With
-                TempList.Add(MDS2)
-            End If
+        Using MStream As New IO.StreamReader(Path)
+            Dim TempRecord As String
+            Dim TempList As New List(Of MotorData.MotorData2)
+            Dim MDS2 As MotorData.MotorData2
+            ' Peek returns -1 at the end of the file, which ends the loop.
+            Do While MStream.Peek > 0
+                TempRecord = MStream.ReadLine()
+                Dim s() As String = TempRecord.Split(vbTab)
+                ' Only lines with exactly 18 tab-separated fields are read; other lines are skipped
+                ' without notice.
+                If s.Count = 18 Then
+                    MDS2 = New MotorData.MotorData2
+                    With MDS2
+                        .MType = s(0)
+                        .Name = s(1)
+                        .WType = s(2)
+                        ' CType throws if a field is not a number; the caller shows the message,
+                        ' so one bad field stops the whole import and nothing is added.
+                        .ContForce = CType(s(3), Single)
+                        .PeakForce = CType(s(4), Single)
+                        .MotorL = CType(s(5), Single)
+                        .MotorWight = CType(s(6), Single)
+                        .MagneticWight = CType(s(7), Single)
+                        .PolePitch = CType(s(8), Single)
+                        .ThermalResistant = CType(s(9), Single)
+                        .AttractionForce = CType(s(10), Single)
+                        .ConCur = CType(s(11), Single)
+                        .PeakCur = CType(s(12), Single)
+                        .BEMF = CType(s(13), Single)
+                        .Resistant = CType(s(14), Single)
+                        .Induct = CType(s(15), Single)
+                        .PeakCurrentInLinearRange = CType(s(16), Single)
+                        .F_Constant_Ratio = CType(s(17), Single)
+                    End With
+                    TempList.Add(MDS2)
+                End If
 
 
-        Loop
-        Return TempList
+            Loop
+            Return TempList
+        End Using
     End Function
 
     Private Sub CombineList(ByRef OrgList As ComponentModel.BindingList(Of MotorData.MotorData2), AddList As List(Of MotorData.MotorData2))
@@ -178,9 +183,9 @@ Public Class DataBaseManager
 
         Dim RowsInClipboard As Integer = ClipValues.Count
 
-        ' A last row whose final value is a lone line feed is the remnant of a trailing line
-        ' break, so it is not counted as a row to paste.
-        If ClipValues.Last.Value.Last.Value = ControlChars.Lf Then
+        ' A last row that is empty is the remnant of a trailing line break, so it is not counted
+        ' as a row to paste.
+        If ClipValues.Last.Value.Count = 1 AndAlso ClipValues.Last.Value(0) = "" Then
 
             RowsInClipboard -= 1
 
@@ -291,7 +296,7 @@ Public Class DataBaseManager
 
     Private Function ClipboardValues(ByVal clipboardvalue As String) As Dictionary(Of Int32, Dictionary(Of Int32, String))
 
-        Dim copyLines As String() = clipboardvalue.Split(Environment.NewLine)
+        Dim copyLines As String() = clipboardvalue.Split({vbCrLf, vbLf}, StringSplitOptions.None)
 
         Dim copyRows As New Dictionary(Of Int32, Dictionary(Of Int32, String))
 

@@ -98,6 +98,7 @@ Partial Public Class LM_Size
         AddHandler PW.ChageMode, AddressOf MasterMode
         PW.ShowDialog()
         RemoveHandler PW.ChageMode, AddressOf MasterMode
+        PW.Dispose()
     End Sub
 
 #End Region
@@ -245,9 +246,9 @@ Partial Public Class LM_Size
         ' 0.1 = 0.15 of moving time.
         Dim MovT As Single = 1 / (2 * Freq) - DT
 
-        ' A negative value means the dwell does not fit in the half period. The caller then marks
+        ' A zero or negative value means the dwell fills the half period. The caller then marks
         ' both frequency and dwell red.
-        If MovT < 0 Then Return False
+        If MovT <= 0 Then Return False
 
         Dim Acc As Single = (4 * Stroke) / MovT / MovT
         Dim AccT As Single = MovT / 2
@@ -404,7 +405,7 @@ Partial Public Class LM_Size
         If e.KeyChar = Chr(13) Then
             If Not TxtLim.CheckNullZero(sender, False, True) Then Exit Sub
 
-            If C2_AccT.Text = 0 AndAlso C2_MaxV.Text = 0 Then
+            If C2_AccT.Text = 0 OrElse C2_MaxV.Text = 0 Then
                 C2_AccT.BackColor = Color.Red
                 C2_MaxV.BackColor = Color.Red
                 Exit Sub

@@ -169,6 +169,9 @@ Partial Public Class LM_Size
         End If
         Compare_Driver(DG_IL, txtDVP.Text, txtDPC.Text, txtDRC.Text)
         Compare_Driver(DG_IR, txtDVP.Text, txtDPC.Text, txtDRC.Text)
+        ' Vacuum changes the force limits too, which Compare_Driver keeps; the tab's results are
+        ' checked again in full, even when its inputs can no longer be computed.
+        TabControl1_SelectedIndexChanged(TabControl1, e)
         TabKeyPressTrigger()
 
     End Sub
@@ -388,6 +391,10 @@ Partial Public Class LM_Size
     End Sub
 
     Private Sub Compare_Driver(DG As DataGridView, DriveV As Single, DriveMaxI As Single, DriveContI As Single)
+        Dim Derating As Single = 1
+        If chkVacuum.Checked = True Then
+            Derating = 0.5
+        End If
         For I = 1 To DG.ColumnCount - 1
             ' Motor force checks in rows 18 and 19 do not depend on drive inputs, so they are kept
             ' and only the drive checks are redone.
@@ -400,8 +407,9 @@ Partial Public Class LM_Size
             End If
 
             ' Current per drive is motor current times motors on this tab over the drive count;
-            ' e.g. 3 A, 2 motors and 1 drive need more than 6 A.
-            If DriveMaxI > (DG.Rows(15).Cells(I).Value * MotorNumber(TabControl1.SelectedIndex).Text) / txtNoD.Text Then
+            ' e.g. 3 A, 2 motors and 1 drive need more than 6 A. The motor's own rating still
+            ' holds, as in CompareMotor.
+            If DriveMaxI > (DG.Rows(15).Cells(I).Value * MotorNumber(TabControl1.SelectedIndex).Text) / txtNoD.Text AndAlso DG.Rows(15).Cells(I).Value <= DG.Rows(3).Cells(I).Value * Derating Then
                 DG.Rows(20).Cells(I).Value = "OK"
                 DG.Rows(20).Cells(I).Style.BackColor = Color.Aqua
             Else
@@ -410,7 +418,7 @@ Partial Public Class LM_Size
                 DG.Rows(23).Cells(I).Value = "NG"
             End If
 
-            If DriveContI > (DG.Rows(16).Cells(I).Value * MotorNumber(TabControl1.SelectedIndex).Text) / txtNoD.Text Then
+            If DriveContI > (DG.Rows(16).Cells(I).Value * MotorNumber(TabControl1.SelectedIndex).Text) / txtNoD.Text AndAlso DG.Rows(16).Cells(I).Value <= DG.Rows(4).Cells(I).Value * Derating Then
                 DG.Rows(21).Cells(I).Value = "OK"
                 DG.Rows(21).Cells(I).Style.BackColor = Color.Aqua
             Else

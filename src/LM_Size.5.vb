@@ -133,6 +133,7 @@ Partial Public Class LM_Size
         ' dialog is cancelled, FileOk does not fire and nothing is saved.
         Pic = TakeScreenShot(Me)
         SaveFileDialog1.ShowDialog()
+        Pic.Dispose()
     End Sub
     Friend Shared Function TakeScreenShot(ByVal Control As Control) As Bitmap
         Dim Picture As New Bitmap(Control.Width,

@@ -6,8 +6,8 @@ Module ModuleLocale
 
     ''' <summary>
     ''' Walks parent and every nested control. A lookup that returns an empty string leaves the
-    ''' current text unchanged. TreeViews are handled two levels deep and ToolStrip drop-downs one
-    ''' level, where each drop-down entry is taken as a ToolStripMenuItem.
+    ''' current text unchanged. TreeViews are handled two levels deep and ToolStrip drop-downs
+    ''' (drop-down and split buttons, menu items) one level.
     ''' </summary>
     Public Sub ChangeUILanguage(lang As String, parent As Control)
         For Each item As Control In parent.Controls
@@ -28,8 +28,8 @@ Module ModuleLocale
                     Dim localeText = Locale.Instance.GetLocaleText(tool.Name, lang)
                     If Not String.IsNullOrEmpty(localeText) Then tool.Text = localeText
                     ' 处理第二及以上层次
-                    If TypeOf tool Is ToolStripDropDownButton Then
-                        For Each subTool As ToolStripMenuItem In tool.DropDownItems
+                    If TypeOf tool Is ToolStripDropDownItem Then
+                        For Each subTool As ToolStripItem In tool.DropDownItems
                             Dim sub_localeText = Locale.Instance.GetLocaleText(subTool.Name, lang)
                             If Not String.IsNullOrEmpty(sub_localeText) Then subTool.Text = sub_localeText
                         Next

@@ -34,8 +34,8 @@ Public Class ModuleLocale2
                     Dim localeText = Locale2.Instance.GetLocaleText(tool.Name, lang)
                     If Not String.IsNullOrEmpty(localeText) Then tool.Text = localeText
                     ' 处理第二及以上层次
-                    If TypeOf tool Is ToolStripDropDownButton Then
-                        For Each subTool As ToolStripMenuItem In tool.DropDownItems
+                    If TypeOf tool Is ToolStripDropDownItem Then
+                        For Each subTool As ToolStripItem In tool.DropDownItems
                             Dim sub_localeText = Locale2.Instance.GetLocaleText(subTool.Name, lang)
                             If Not String.IsNullOrEmpty(sub_localeText) Then subTool.Text = sub_localeText
                         Next

@@ -116,17 +116,18 @@ Public Class Text_Limit
     End Sub
 
     ''' <summary>
-    ''' Bounds are inclusive. Empty or out-of-range text gets D_Value if SetDefault, else the nearer
-    ''' bound; the box turns red and False returns. Example: max 100, text "150" gives "100".
+    ''' Bounds are inclusive. Out-of-range text, or text that is not a number ("", "-", "."), gets
+    ''' D_Value if SetDefault, else the nearer bound, min for no number; the box turns red and False
+    ''' returns. Example: max 100, text "150" gives "100".
     ''' </summary>
     Public Function LimitRange(ByRef sender As System.Object, ByVal min As Single, ByVal max As Single, ByVal D_Value As Single, ByVal SetDefault As Boolean, ByVal ColorChange As Boolean) As Boolean
 
         Dim Txt As TextBox = sender
 
-        If (Txt.Text = "") OrElse (CDbl(Txt.Text) < min) OrElse (CDbl(Txt.Text) > max) Then
+        If (Not IsNumeric(Txt.Text)) OrElse (CDbl(Txt.Text) < min) OrElse (CDbl(Txt.Text) > max) Then
             If SetDefault = True Then
                 Txt.Text = D_Value
-            ElseIf CDbl(Txt.Text) < min Then
+            ElseIf (Not IsNumeric(Txt.Text)) OrElse CDbl(Txt.Text) < min Then
                 Txt.Text = min
             ElseIf CDbl(Txt.Text) > max Then
                 Txt.Text = max
@@ -142,16 +143,17 @@ Public Class Text_Limit
 
     ''' <summary>
     ''' Bounds are exclusive: with min 0 and text "0" it returns False and turns red, yet without
-    ''' SetDefault the text stays "0", as the clamps test strictly.
+    ''' SetDefault the text stays "0", as the clamps test strictly. Text that is not a number takes
+    ''' min, as in LimitRange.
     ''' </summary>
     Public Function LimitRange2(ByRef sender As System.Object, ByVal min As Single, ByVal max As Single, ByVal D_Value As Single, ByVal SetDefault As Boolean, ByVal ColorChange As Boolean) As Boolean
 
         Dim Txt As ToolStripTextBox = sender
 
-        If (Txt.Text = "") OrElse (CDbl(Txt.Text) <= min) OrElse (CDbl(Txt.Text) >= max) Then
+        If (Not IsNumeric(Txt.Text)) OrElse (CDbl(Txt.Text) <= min) OrElse (CDbl(Txt.Text) >= max) Then
             If SetDefault = True Then
                 Txt.Text = D_Value
-            ElseIf CDbl(Txt.Text) < min Then
+            ElseIf (Not IsNumeric(Txt.Text)) OrElse CDbl(Txt.Text) < min Then
                 Txt.Text = min
             ElseIf CDbl(Txt.Text) > max Then
                 Txt.Text = max

@@ -57,7 +57,11 @@ Public Class main
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         DB_Manager.Show()
         Me.Visible = False
-        AddHandler DB_Manager.FormClosing, Sub() Showup() '關閉後顯示本視窗
+        AddHandler DB_Manager.FormClosing, AddressOf DB_Manager_FormClosing '關閉後顯示本視窗
 
+    End Sub
+    Private Sub DB_Manager_FormClosing(sender As Object, e As FormClosingEventArgs)
+        RemoveHandler DB_Manager.FormClosing, AddressOf DB_Manager_FormClosing
+        Showup()
     End Sub
 End Class

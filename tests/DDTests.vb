@@ -84,6 +84,10 @@ Public Class DDTests
         Enter(dd.P2_MS, "90", dd.P2_ML, "0.01", dd.P2_MDT, "0.2", dd.P2_MFreq, "0")
         Assert.That(dd.P2_MFreq.BackColor, [Is].EqualTo(Color.Red))
         Assert.That(dd.P2_Res_MaxF.Text, [Is].Empty)
+        dd.TabControl1.SelectedIndex = 4
+        Enter(dd.C2_MS, "90", dd.C2_MaxV, "1", dd.C2_MDT, "0.2", dd.C2_ML, "0.01", dd.C2_AccT, "0")
+        Assert.That({dd.C2_AccT.BackColor, dd.C2_MaxV.BackColor}, [Is].All.EqualTo(Color.Red))
+        Assert.That(dd.C2_Res_MaxF.Text, [Is].Empty)
     End Sub
 
     <Test> Public Sub J17_drive_regen_temperature_and_vacuum_redo_the_rows()
@@ -105,6 +109,13 @@ Public Class DDTests
         Assert.That(Rows("DR105_8S")(4), [Is].EqualTo("OK"))
         dd.chkVacuum.Checked = True
         Assert.That(Rows("DR105_8S")(4), [Is].EqualTo("NG"))
+        ' A zero move time keeps the last results: vacuum and the drive still check them in full.
+        dd.chkVacuum.Checked = False
+        Enter(dd.P1_MVT, "0")
+        dd.chkVacuum.Checked = True
+        Assert.That(Rows("DR105_8S")(4), [Is].EqualTo("NG"))
+        Enter(dd.txtDVP, "310")
+        Assert.That(Rows("DR105_8S")(6), [Is].EqualTo("NG"))
     End Sub
 
     <Test> Public Sub J17_filters_panels_and_tab_switch()

@@ -72,6 +72,17 @@ Public Class DataBaseTests
             Assert.That(m.MD.MotorTable2.Count, [Is].EqualTo(count + 1))
             Assert.That(m.MD.MotorTable2.Last.Name & m.MD.MotorTable2.Last.PeakCurrentInLinearRange, [Is].EqualTo("DR9991.5"))
             Assert.That(db.DG_Motor.Rows(count).Cells(Column("Name")).Value, [Is].EqualTo("DR999"))
+            ' A field that is not a number ends the import with a message; the file is let go.
+            Dim message As String = ""
+            File.WriteAllText(txt, "DR" & vbTab & "DR998" & vbTab & "S" & vbTab & "abc" & String.Concat(Enumerable.Repeat(vbTab & "1.5", 14)) & vbLf)
+            WhenDialogOpens(Sub(f)
+                                message = MessageText(f)
+                                f.Close()
+                            End Sub)
+            Import(txt)
+            Assert.That(message, Does.Contain("abc"))
+            Assert.That(m.MD.MotorTable2.Count, [Is].EqualTo(count + 1))
+            File.Open(txt, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
         Finally
             While m.MD.MotorTable2.Count > count
                 m.MD.MotorTable2.RemoveAt(count)
@@ -82,20 +93,27 @@ Public Class DataBaseTests
     <Test> Public Sub J22_Ctrl_V_pastes_from_the_top_left_cell_and_lists_text_in_number_columns()
         Dim row = m.MD.MotorTable2(0), nextRow = m.MD.MotorTable2(1)
         Dim keep = {row.ContForce, row.PeakForce, nextRow.ContForce, nextRow.PeakForce}
+        Dim names = m.MD.MotorTable2.Take(3).Select(Function(r) r.Name).ToArray
         Dim message As String = ""
         Clipboard.SetText("7" & vbTab & "8" & vbLf & "9" & vbTab & "x")
         db.DG_Motor.CurrentCell = db.DG_Motor(Column("PeakForce"), 1)
         db.DG_Motor(Column("ContForce"), 0).Selected = True
         WhenDialogOpens(Sub(f)
-                            message = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm").GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                            message = MessageText(f)
                             f.Close()
                         End Sub)
         PreviewKeyDown(db.DG_Motor, Keys.Control Or Keys.V)
         Try
             Assert.That({row.ContForce, row.PeakForce, nextRow.ContForce, nextRow.PeakForce}, [Is].EqualTo({7, 8, 9, keep(3)}))
             Assert.That(message, Does.Contain("ErrorData : x"))
+            ' Rows copied on Windows end in CR LF, the last one too: no line break reaches a cell.
+            Clipboard.SetText("PMA" & vbCrLf & "PMB" & vbCrLf)
+            db.DG_Motor.CurrentCell = db.DG_Motor(Column("Name"), 0)
+            PreviewKeyDown(db.DG_Motor, Keys.Control Or Keys.V)
+            Assert.That(m.MD.MotorTable2.Take(3).Select(Function(r) r.Name), [Is].EqualTo({"PMA", "PMB", names(2)}))
         Finally
             row.ContForce = keep(0) : row.PeakForce = keep(1) : nextRow.ContForce = keep(2)
+            For i = 0 To 2 : m.MD.MotorTable2(i).Name = names(i) : Next
         End Try
     End Sub
 End Class

@@ -103,7 +103,10 @@ Public Class LMTests
         Select_tab(5)
         Enter(lm.V1_MS, "0.3", lm.V1_ML, "5", lm.V1_MAngle, "0", lm.V1_MCT, "1", lm.V1_MDT, "0.5")
         Assert.That({lm.V1_MCT.BackColor, lm.V1_MDT.BackColor}, [Is].All.EqualTo(Color.Red))
-        Assert.That(Boxes(lm.P1_Res_MaxF, lm.P2_Res_MaxF, lm.V1_Res_MaxF), [Is].All.Empty)
+        Select_tab(4)
+        Enter(lm.C2_MS, "1", lm.C2_MaxV, "1", lm.C2_MDT, "0.2", lm.C2_ML, "5", lm.C2_AccT, "0")
+        Assert.That({lm.C2_AccT.BackColor, lm.C2_MaxV.BackColor}, [Is].All.EqualTo(Color.Red))
+        Assert.That(Boxes(lm.P1_Res_MaxF, lm.P2_Res_MaxF, lm.V1_Res_MaxF, lm.C2_Res_MaxF), [Is].All.Empty)
         Assert.That(Cell(lm.DG_IL, 23, 1), [Is].Null)
     End Sub
 
@@ -126,6 +129,10 @@ Public Class LMTests
         Assert.That(Rows(lm.DG_IR, "CA2_55P")(9), [Is].EqualTo("NG"), "nothing recomputed")
         Enter(lm.txtDRC, "10")
         Assert.That(Rows(lm.DG_IR, "CA2_55P"), [Is].EqualTo(CA2_55P_PTP1))
+        ' A zero move time keeps the last results; PM2 still needs 24.3 A, above its rated peak.
+        Enter(lm.P1_MVT, "0")
+        Enter(lm.txtDVP, "310")
+        Assert.That(Rows(lm.DG_IL, "PM2W1")(6), [Is].EqualTo("NG"))
     End Sub
 
     <Test> Public Sub J7_the_regen_boxes_give_power_and_resistance_or_NC()
@@ -144,6 +151,11 @@ Public Class LMTests
         lm.chkVacuum.Checked = True
         Assert.That(Rows(lm.DG_IR, "CA2_55P")(5), [Is].EqualTo("NG"))
         Assert.That(Rows(lm.DG_IR, "CA2_55P")(9), [Is].EqualTo("NG"))
+        ' A zero move time keeps the last results, and vacuum still halves the limits they meet.
+        lm.chkVacuum.Checked = False
+        Enter(lm.P1_MVT, "0")
+        lm.chkVacuum.Checked = True
+        Assert.That(Rows(lm.DG_IR, "CA2_55P")(5), [Is].EqualTo("NG"))
     End Sub
 
     <Test> Public Sub J9_the_filters_hide_OK_or_NG_columns()

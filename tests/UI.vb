@@ -69,6 +69,10 @@ Friend Module UI
         controls.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
     End Sub
 
+    Function MessageText(box As Form) As String
+        Return GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm").GetField("msgbox_text", Flags).GetValue(box)
+    End Function
+
     Function Shows(picture As Bitmap, colour As Color) As Boolean
         For x = 0 To picture.Width - 1 Step 3
             For y = 0 To picture.Height - 1 Step 3
