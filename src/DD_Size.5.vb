@@ -67,9 +67,7 @@ Partial Public Class DD_Size
     Private Sub chkVacuum_CheckedChanged(sender As Object, e As EventArgs) Handles chkVacuum.CheckedChanged
         Call TxtLim.TextWhite(D_Panel)
         If DG_DR.Rows(資料屬性.V_rq).Cells(1).Value = Nothing Then Exit Sub
-        Call Compare_Driver(DG_DD, txtDVP.Text, txtDPC.Text, txtDRC.Text)
-        Call Compare_Driver(DG_DR, txtDVP.Text, txtDPC.Text, txtDRC.Text)
-        ' Vacuum changes the torque limits too; the tab's results are checked again in full.
+        ' Vacuum changes the torque and current limits: the tab's results are checked again in full.
         Call TabControl1_SelectedIndexChanged(TabControl1, e)
         Call TabKeyPressTrigger()
     End Sub
@@ -203,9 +201,7 @@ Partial Public Class DD_Size
             ' Every check is strict, so a value exactly at its limit fails.
             Call SetCheck(DG, 資料屬性.Check_Peak_Force, I, Torque < DG.Rows(資料屬性.Peak_force).Cells(I).Value * Derating)
             Call SetCheck(DG, 資料屬性.Check_Cont_Force, I, ContF < DG.Rows(資料屬性.Cont_force).Cells(I).Value * Derating)
-            Call SetCheck(DG, 資料屬性.Check_Peak_Cur, I, DriveMaxI > DG.Rows(資料屬性.Imax_rq).Cells(I).Value AndAlso DG.Rows(資料屬性.Imax_rq).Cells(I).Value <= DG.Rows(資料屬性.Peak_current).Cells(I).Value * Derating)
-            Call SetCheck(DG, 資料屬性.Check_Cont_Cur, I, DriveContI > DG.Rows(資料屬性.Icont_rq).Cells(I).Value AndAlso DG.Rows(資料屬性.Icont_rq).Cells(I).Value <= DG.Rows(資料屬性.Cont_current).Cells(I).Value * Derating)
-            Call SetCheck(DG, 資料屬性.Check_Vtg, I, DriveV > DG.Rows(資料屬性.V_rq).Cells(I).Value)
+            Call SetDriveChecks(DG, I, DriveV, DriveMaxI, DriveContI, Derating)
 
             ' Temperature is only estimated for motors that passed every check.
             If DG.Rows(資料屬性.Result).Cells(I).Value = "NG" Then
@@ -233,8 +229,18 @@ Partial Public Class DD_Size
     End Sub
 
     ''' <summary>
-    ''' Redoes the drive checks only; the motor torque checks do not depend on the drive. The
-    ''' current checks keep the motor's own rating, as in CompareMotor.
+    ''' The drive checks of one motor column: each required current within the drive and within the
+    ''' motor's own (derated) rating, and the required voltage within the drive's.
+    ''' </summary>
+    Private Sub SetDriveChecks(ByRef DG As DataGridView, Column As Integer, DriveV As Single, DriveMaxI As Single, DriveContI As Single, Derating As Single)
+        Call SetCheck(DG, 資料屬性.Check_Peak_Cur, Column, DriveMaxI > DG.Rows(資料屬性.Imax_rq).Cells(Column).Value AndAlso DG.Rows(資料屬性.Imax_rq).Cells(Column).Value <= DG.Rows(資料屬性.Peak_current).Cells(Column).Value * Derating)
+        Call SetCheck(DG, 資料屬性.Check_Cont_Cur, Column, DriveContI > DG.Rows(資料屬性.Icont_rq).Cells(Column).Value AndAlso DG.Rows(資料屬性.Icont_rq).Cells(Column).Value <= DG.Rows(資料屬性.Cont_current).Cells(Column).Value * Derating)
+        Call SetCheck(DG, 資料屬性.Check_Vtg, Column, DriveV > DG.Rows(資料屬性.V_rq).Cells(Column).Value)
+    End Sub
+
+    ''' <summary>
+    ''' Redoes the drive checks only, with CompareMotor's SetDriveChecks; the motor torque checks do
+    ''' not depend on the drive.
     ''' </summary>
     Private Sub Compare_Driver(DG As DataGridView, DriveV As Single, DriveMaxI As Single, DriveContI As Single)
         Dim Derating As Single = If(chkVacuum.Checked, 0.5, 1)
@@ -244,9 +250,7 @@ Partial Public Class DD_Size
             Else
                 DG.Rows(資料屬性.Result).Cells(I).Value = "OK"
             End If
-            Call SetCheck(DG, 資料屬性.Check_Peak_Cur, I, DriveMaxI > DG.Rows(資料屬性.Imax_rq).Cells(I).Value AndAlso DG.Rows(資料屬性.Imax_rq).Cells(I).Value <= DG.Rows(資料屬性.Peak_current).Cells(I).Value * Derating)
-            Call SetCheck(DG, 資料屬性.Check_Cont_Cur, I, DriveContI > DG.Rows(資料屬性.Icont_rq).Cells(I).Value AndAlso DG.Rows(資料屬性.Icont_rq).Cells(I).Value <= DG.Rows(資料屬性.Cont_current).Cells(I).Value * Derating)
-            Call SetCheck(DG, 資料屬性.Check_Vtg, I, DriveV > DG.Rows(資料屬性.V_rq).Cells(I).Value)
+            Call SetDriveChecks(DG, I, DriveV, DriveMaxI, DriveContI, Derating)
         Next
         Call ShowOK_NG(DG)
     End Sub
