@@ -1,9 +1,4 @@
-Imports MotoSizing.DD_Size_Parameters
 Imports System.Windows.Forms.DataVisualization.Charting
-Imports MotoSizing.Base_Function
-Imports MotoSizing.Excel_Function
-Imports MotoSizing.DD_Size_Calfunctions
-Imports MotoSizing.Reg_Antransmission
 
 Partial Public Class DD_Size
     Inherits System.Windows.Forms.Form

@@ -242,7 +242,6 @@ Partial Public Class DD_Size
     ''' gold column holds the row labels.
     ''' </summary>
     Private Sub ADD_DG(ByRef DG As DataGridView, ByVal MotorType As String, ByVal ShowAttractionForce As Boolean, ByVal ShowPeakCurrentInLinearRange As Boolean)
-        Dim DG_Style As New DataGridTextBoxColumn
 
         Dim DD_Row(30) As List(Of String)
         Call Set_RowHeader(DD_Row)
@@ -311,7 +310,6 @@ Partial Public Class DD_Size
     End Sub
 
     Private Sub ADD_DG_DD(ByRef DG As DataGridView)
-        Dim DG_Style As New DataGridTextBoxColumn
         Dim DD_Row(40) As List(Of String)
         Call Set_RowHeader(DD_Row)
         '-----------------------
@@ -355,7 +353,6 @@ Partial Public Class DD_Size
     End Sub
 
     Private Sub ADD_DG_DR(ByRef DG As DataGridView)
-        Dim DG_Style As New DataGridTextBoxColumn
 
         Dim DR_Row(30) As List(Of String)
         Call Set_RowHeader(DR_Row)

@@ -7,7 +7,6 @@ Partial Public Class LM_Size
 #Region "更新資料庫"
 
     Private Sub ADD_DG_IR(ByRef DG As DataGridView)
-        Dim CName As New DataGridTextBoxColumn
         Dim Data(30) As List(Of String)
 
         Set_RowHeader(Data)

@@ -126,7 +126,6 @@ Partial Public Class LM_Size
 
 #Region "Diaplay data Form Define"
     Private Sub ADD_DG(ByRef DG As DataGridView, ByVal MotorType As String, ByVal ShowAttractionForce As Boolean, ByVal ShowPeakCurrentInLinearRange As Boolean)
-        Dim TS_DG As New DataGridTextBoxColumn
         ' Holds 31 lists, but only rows 0 to 25 are filled and added to the grid.
         Dim Row(30) As List(Of String)    '[Row][Column]
         Set_RowHeader(Row)
@@ -181,7 +180,6 @@ Partial Public Class LM_Size
         DG.Rows(6).Visible = ShowPeakCurrentInLinearRange
     End Sub
     Private Sub ADD_DG_IL(ByRef DG As DataGridView)
-        Dim TS_DG As New DataGridTextBoxColumn
         Dim Row(30) As List(Of String)    '[Row][Column]
         Set_RowHeader(Row)
         DG.Columns.Add("1", " ")

@@ -10,7 +10,6 @@ Public Class Tiptool
     ''' <remarks></remarks>
     Public Sub Initial()
         Me.TipType.Active = True
-        TipType.Active = True
 
         ' Delays are in milliseconds. Setting AutomaticDelay also sets InitialDelay, AutoPopDelay
         ' and ReshowDelay, so it must come before the explicit values below or it overwrites them.
