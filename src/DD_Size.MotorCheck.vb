@@ -2,7 +2,7 @@ Partial Public Class DD_Size
     Inherits System.Windows.Forms.Form
 
 #Region "Vertical mode input " '-------------------------------------------------------------
-    Private Sub TextBox5_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles V1_MCT.KeyPress, V1_MDT.KeyPress, V1_ML.KeyPress, V1_MS.KeyPress, V1_MAngle.KeyPress, V1_MNof.KeyPress, V1_MFF.KeyPress, V1_MSF.KeyPress
+    Private Sub V1_MS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles V1_MCT.KeyPress, V1_MDT.KeyPress, V1_ML.KeyPress, V1_MS.KeyPress, V1_MAngle.KeyPress, V1_MNof.KeyPress, V1_MFF.KeyPress, V1_MSF.KeyPress
         Call TxtLim.KeyPress(sender, e, , True, True)
         If e.KeyChar = Chr(13) Then
             If TxtLim.CheckNullZero(sender, , True) = False Then Exit Sub
@@ -110,7 +110,7 @@ Partial Public Class DD_Size
             Case 運動條件.PTP3 : P3_MS_KeyPress(Txt, e)
             Case 運動條件.Cur1 : C1_MS_KeyPress(Txt, e)
             Case 運動條件.Cur2 : C2_MS_KeyPress(Txt, e)
-            Case 運動條件.Ver : TextBox5_KeyPress(Txt, e)
+            Case 運動條件.Ver : V1_MS_KeyPress(Txt, e)
         End Select
     End Sub
 #End Region

@@ -107,9 +107,9 @@ Partial Public Class DD_Size
         Lang_Select(4) = Lang_DEU
     End Sub
 
-    Private Sub Lang_Eng_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lang_ENG.CheckedChanged, Lang_CHS.CheckedChanged, Lang_CHT.CheckedChanged, Lang_JP.CheckedChanged, Lang_DEU.CheckedChanged
+    Private Sub Lang_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lang_ENG.CheckedChanged, Lang_CHS.CheckedChanged, Lang_CHT.CheckedChanged, Lang_JP.CheckedChanged, Lang_DEU.CheckedChanged
         ' Menu items fire CheckedChanged while the form is still being built, so changes are
-        ' ignored until Form1_Load sets Ini_flag at its end.
+        ' ignored until DD_Size_Load sets Ini_flag at its end.
         If Not Ini_flag Then Exit Sub
         Dim tmp As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
         If tmp.Checked Then
@@ -203,7 +203,7 @@ Partial Public Class DD_Size
         DB_Manager = DB_M
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub DD_Size_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The grids must be filled before MasterMode, which indexes rows Imax_rq to Check_Vtg.
         ' UserPassWord is still Nothing here, so those rows and the database button start hidden.
         ADD_DG(DG_DD, "DD", False, True)
@@ -438,7 +438,7 @@ Partial Public Class DD_Size
 
     End Sub
 
-    Private Sub ToolStripButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Dim PW As New PassWord
 
         PW.ControlWindow = PassWord.CtrWindow.DD

@@ -137,7 +137,7 @@ Public Class DataBaseManager
             OrgList.Add(item)
         Next
     End Sub
-    Private Sub DG_Motor_KeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles DG_Motor.PreviewKeyDown
+    Private Sub DG_Motor_PreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles DG_Motor.PreviewKeyDown
         Dim dataGridView As DataGridView = DirectCast(sender, DataGridView)
 
         ' Only Ctrl alone with V pastes; adding Shift or Alt does not.

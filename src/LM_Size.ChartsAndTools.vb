@@ -128,7 +128,7 @@ Partial Public Class LM_Size
         ShowOK_NG(DG_IR)
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles Tool5.Click
+    Private Sub Tool5_Click(sender As Object, e As EventArgs) Handles Tool5.Click
         ' The form is captured before the dialog opens, so the dialog is not in the image. If the
         ' dialog is cancelled, FileOk does not fire and nothing is saved.
         Pic = TakeScreenShot(Me)
@@ -168,7 +168,7 @@ Partial Public Class LM_Size
             Case 4
                 C2_MS_KeyPress(Txt, e)
             Case 5
-                TextBox5_KeyPress(Txt, e)
+                V1_MS_KeyPress(Txt, e)
         End Select
 
     End Sub

@@ -37,12 +37,12 @@ Partial Public Class LM_Size
         SafetyToDivid = Safety
         Return True
     End Function
-    Private Sub TextBox5_KeyDown(sender As Object, e As KeyEventArgs) Handles V1_MCT.KeyDown, V1_MDT.KeyDown, V1_ML.KeyDown, V1_MS.KeyDown, V1_MAngle.KeyDown, V1_MNof.KeyDown, V1_MFF.KeyDown, V1_MSF.KeyDown
+    Private Sub V1_MS_KeyDown(sender As Object, e As KeyEventArgs) Handles V1_MCT.KeyDown, V1_MDT.KeyDown, V1_ML.KeyDown, V1_MS.KeyDown, V1_MAngle.KeyDown, V1_MNof.KeyDown, V1_MFF.KeyDown, V1_MSF.KeyDown
         TxtLim.Delete_KeyDown(sender, e, True)
     End Sub
 
 
-    Private Sub TextBox5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles V1_MCT.KeyPress, V1_MDT.KeyPress, V1_ML.KeyPress, V1_MS.KeyPress, V1_MAngle.KeyPress, V1_MNof.KeyPress, V1_MFF.KeyPress, V1_MSF.KeyPress
+    Private Sub V1_MS_KeyPress(sender As Object, e As KeyPressEventArgs) Handles V1_MCT.KeyPress, V1_MDT.KeyPress, V1_ML.KeyPress, V1_MS.KeyPress, V1_MAngle.KeyPress, V1_MNof.KeyPress, V1_MFF.KeyPress, V1_MSF.KeyPress
         TxtLim.KeyPress(sender, e, False, True, True)
         If e.KeyChar = ChrW(13) Then
             If TxtLim.CheckNullZero(sender, False, True) = False Then

@@ -90,7 +90,7 @@ Partial Public Class LM_Size
         End If
     End Sub
 
-    Private Sub ToolStripButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Dim PW As New PassWord
         PW.ControlWindow = PassWord.CtrWindow.LM
         ' ShowDialog blocks, so MasterMode is wired only while the password dialog is open.

@@ -9,9 +9,9 @@ Partial Public Class LM_Size
         Lang_Select(4) = Lang_DEU
     End Sub
 
-    Private Sub Lang_Eng_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lang_ENG.CheckedChanged, Lang_DEU.CheckedChanged, Lang_CHS.CheckedChanged, Lang_CHT.CheckedChanged, Lang_JP.CheckedChanged
+    Private Sub Lang_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lang_ENG.CheckedChanged, Lang_DEU.CheckedChanged, Lang_CHS.CheckedChanged, Lang_CHT.CheckedChanged, Lang_JP.CheckedChanged
         ' CheckedChanged can fire while the form is still loading; Ini_flag only turns True at the
-        ' end of Form1_Load, so those early events are ignored.
+        ' end of LM_Size_Load, so those early events are ignored.
         If Ini_flag = False Then Exit Sub
         Dim Chk_now As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
         If Chk_now.Checked Then
@@ -106,7 +106,7 @@ Partial Public Class LM_Size
     Dim SafetyFactor(System.Enum.GetNames(GetType(運動條件)).Count - 1) As TextBox
     Dim MotorNumber(System.Enum.GetNames(GetType(運動條件)).Count - 1) As TextBox
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub LM_Size_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ADD_DG(DG_IL, "Ironless".ToUpper, False, False)
         ADD_DG(DG_IR, "Iron".ToUpper, True, True)
         MasterMode("")

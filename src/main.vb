@@ -49,7 +49,7 @@ Public Class main
         Combo_Lang.SelectedIndex = Lang_now
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Combo_Lang.SelectedIndexChanged
+    Private Sub Combo_Lang_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Combo_Lang.SelectedIndexChanged
         Dim combobox = DirectCast(sender, ComboBox)
         Lang_now = DirectCast(combobox.SelectedIndex, LangType)
     End Sub
