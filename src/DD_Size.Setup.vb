@@ -319,10 +319,10 @@ Partial Public Class DD_Size
 
         ' Shading here follows the parity of the MotorName value, not name changes. The torque
         ' constant is rounded to 1 place, e.g. 20 / 8 = 2.5.
-        For i As MotorData.MotorName = MotorData.MotorName.DD_Last To 58
+        For i As MotorData.MotorName = MotorData.MotorName.DD_Last To MotorData.MotorName.DD_First
             If Not IsNothing(MD.MotorTable(i).Name) Then
                 Dim mName As String = MD.MotorTable(i).Name
-                For j As MotorData.WidingType = MotorData.WidingType.W1 To 8
+                For j As MotorData.WidingType = MotorData.WidingType.W1 To MotorData.WidingType.F
                     If Not IsNothing(MD.MotorTable(i).Wind(j).WType) Then
                         DG.Columns.Add(mName & MD.WidingStr(j), mName)
                         DG.Columns(DG.Columns.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
@@ -360,10 +360,10 @@ Partial Public Class DD_Size
         DG.Columns.Add(1, " ")
         DG.Columns(DG.Columns.Count - 1).DefaultCellStyle.BackColor = Color.Gold
 
-        For i As MotorData.MotorName = MotorData.MotorName.DR105_8 To 72
+        For i As MotorData.MotorName = MotorData.MotorName.DR105_8 To MotorData.MotorName.DR140_70
             If Not IsNothing(MD.MotorTable(i).Name) Then
                 Dim mName As String = MD.MotorTable(i).Name
-                For j As MotorData.WidingType = MotorData.WidingType.W1 To 8
+                For j As MotorData.WidingType = MotorData.WidingType.W1 To MotorData.WidingType.F
                     If Not IsNothing(MD.MotorTable(i).Wind(j).WType) Then
                         DG.Columns.Add(mName & MD.WidingStr(j), mName)
                         DG.Columns(DG.Columns.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable

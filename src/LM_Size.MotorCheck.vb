@@ -125,9 +125,9 @@ Partial Public Class LM_Size
                 TxtLim.TextWhite(D_Panel)
                 TxtLim.TextWhite(D_Panel2)
             End If
-            ' Row 17 is filled by CompareMotor; while it is empty no motor has been compared yet
-            ' and Compare_Driver would read blank rows 15 to 17.
-            If DG_IL.Rows(17).Cells(1).Value = Nothing Then
+            ' Req_Voltage is filled by CompareMotor; while it is empty no motor has been compared yet
+            ' and Compare_Driver would read blank Req_ rows.
+            If DG_IL.Rows(資料屬性.Req_Voltage).Cells(1).Value = Nothing Then
                 Exit Sub
             End If
             Compare_Driver(DG_IL, txtDVP.Text, txtDPC.Text, txtDRC.Text)
@@ -148,7 +148,7 @@ Partial Public Class LM_Size
                 TxtLim.TextWhite(D_Panel)
                 TxtLim.TextWhite(D_Panel2)
             End If
-            If DG_IL.Rows(17).Cells(1).Value = Nothing Then
+            If DG_IL.Rows(資料屬性.Req_Voltage).Cells(1).Value = Nothing Then
                 Exit Sub
             End If
 
@@ -164,7 +164,7 @@ Partial Public Class LM_Size
     Private Sub chkVacuum_CheckedChanged(sender As Object, e As EventArgs) Handles chkVacuum.CheckedChanged
         TxtLim.TextWhite(D_Panel)
         TxtLim.TextWhite(D_Panel2)
-        If DG_IL.Rows(17).Cells(1).Value = Nothing Then
+        If DG_IL.Rows(資料屬性.Req_Voltage).Cells(1).Value = Nothing Then
             Exit Sub
         End If
         Compare_Driver(DG_IL, txtDVP.Text, txtDPC.Text, txtDRC.Text)
@@ -236,8 +236,8 @@ Partial Public Class LM_Size
         Dim BaseSpeed As Single = MS
         Dim Tf, AvgCF, AvgCom_F As Single
         For I = 1 To DG.ColumnCount - 1
-            Tf = DG.Rows(7).Cells(I).Value
-            AvgCF = DG.Rows(5).Cells(I).Value
+            Tf = DG.Rows(資料屬性.Resist).Cells(I).Value
+            AvgCF = DG.Rows(資料屬性.ForceConstant).Cells(I).Value
             ' This is the same current as MaxI in CompareMotor, with the safety factor taken back
             ' out.
             AvgCom_F = Force / AvgCF / saftyFactor
@@ -255,15 +255,15 @@ Partial Public Class LM_Size
                 R = (AV ^ 2 / Q) - EMR
 
                 ' Power and resistance are rounded up to whole numbers.
-                DG.Rows(24).Cells(I).Value = Math.Ceiling(Q)
-                DG.Rows(25).Cells(I).Value = Math.Ceiling(R)
-                DG.Rows(24).Cells(I).Style.BackColor = Color.Aqua
-                DG.Rows(25).Cells(I).Style.BackColor = Color.Aqua
+                DG.Rows(資料屬性.Min_Power).Cells(I).Value = Math.Ceiling(Q)
+                DG.Rows(資料屬性.Min_Resist).Cells(I).Value = Math.Ceiling(R)
+                DG.Rows(資料屬性.Min_Power).Cells(I).Style.BackColor = Color.Aqua
+                DG.Rows(資料屬性.Min_Resist).Cells(I).Style.BackColor = Color.Aqua
             Else
-                DG.Rows(24).Cells(I).Value = "NC"
-                DG.Rows(25).Cells(I).Value = "NC"
-                DG.Rows(24).Cells(I).Style.BackColor = Color.White
-                DG.Rows(25).Cells(I).Style.BackColor = Color.White
+                DG.Rows(資料屬性.Min_Power).Cells(I).Value = "NC"
+                DG.Rows(資料屬性.Min_Resist).Cells(I).Value = "NC"
+                DG.Rows(資料屬性.Min_Power).Cells(I).Style.BackColor = Color.White
+                DG.Rows(資料屬性.Min_Resist).Cells(I).Style.BackColor = Color.White
             End If
         Next
     End Sub
@@ -286,18 +286,18 @@ Partial Public Class LM_Size
         Dim MotorEMF As Single
         Dim TabS As TabControl = TabControl1
         For I = 1 To DG.ColumnCount - 1
-            MaxF = DG.Rows(5).Cells(I).Value '馬達力
-            SL = DG.Rows(8).Cells(I).Value
-            Inertia = DG.Rows(7).Cells(I).Value
-            TL = DG.Rows(9).Cells(I).Value
-            Pitch = DG.Rows(11).Cells(I).Value
+            MaxF = DG.Rows(資料屬性.ForceConstant).Cells(I).Value '馬達力
+            SL = DG.Rows(資料屬性.Induct).Cells(I).Value
+            Inertia = DG.Rows(資料屬性.Resist).Cells(I).Value
+            TL = DG.Rows(資料屬性.BEMF).Cells(I).Value
+            Pitch = DG.Rows(資料屬性.PolePitch).Cells(I).Value
             MaxI = Force / MaxF '需求最大電流
             If DG.Name = DG_IR.Name Then
-                If MaxI > DG.Rows(6).Cells(I).Value Then
-                    ' For DG_IR, above the row 6 current the row 5 ratio is no longer used;
-                    ' current comes from the slope between the continuous point (rows 2 and 4) and
-                    ' the peak point (rows 1 and 3).
-                    MaxI = Res_MaxF(TabS.SelectedIndex).Text / ((DG.Rows(1).Cells(I).Value - DG.Rows(2).Cells(I).Value) / (DG.Rows(3).Cells(I).Value - DG.Rows(4).Cells(I).Value))
+                If MaxI > DG.Rows(資料屬性.PeakCurrentInLinearRange).Cells(I).Value Then
+                    ' For DG_IR, above the linear-range current the force constant is no longer used;
+                    ' current comes from the slope between the continuous point (force and current) and
+                    ' the peak point.
+                    MaxI = Res_MaxF(TabS.SelectedIndex).Text / ((DG.Rows(資料屬性.PeakForce).Cells(I).Value - DG.Rows(資料屬性.ContinuousForce).Cells(I).Value) / (DG.Rows(資料屬性.PeakCurrent).Cells(I).Value - DG.Rows(資料屬性.ContinuousCurrent).Cells(I).Value))
                 End If
             End If
             ML = MaxI * Inertia / 2 * Math.Sqrt(3)
@@ -306,14 +306,13 @@ Partial Public Class LM_Size
             ' Resistive plus inductive drop and back-EMF are added as vectors, then given a 30%
             ' margin.
             Dim RequiredVoltage As Single = Math.Sqrt(((ML + CL) ^ 2) + (MotorEMF ^ 2)) * 1.3
-            DG.Rows(15).Cells(I).Value = Math.Round(MaxI, 1)
-            ' Row 16 is the continuous current, found with the same row 5 force-per-amp value as
-            ' row 15.
-            DG.Rows(16).Cells(I).Value = Math.Round(ContF / MaxF, 1)
-            DG.Rows(17).Cells(I).Value = Math.Ceiling(RequiredVoltage)
-            ' Row 23 starts as OK and any failed check below sets it to NG, so it ends as the AND
-            ' of rows 18 to 22.
-            DG.Rows(23).Cells(I).Value = "OK"
+            DG.Rows(資料屬性.Req_PeakCur).Cells(I).Value = Math.Round(MaxI, 1)
+            ' The continuous current is found with the same force constant as the peak current.
+            DG.Rows(資料屬性.Req_ContCur).Cells(I).Value = Math.Round(ContF / MaxF, 1)
+            DG.Rows(資料屬性.Req_Voltage).Cells(I).Value = Math.Ceiling(RequiredVoltage)
+            ' Result starts as OK and any failed check below sets it to NG, so it ends as the AND
+            ' of the five Result_ rows.
+            DG.Rows(資料屬性.Result).Cells(I).Value = "OK"
             Dim Derating As Single = 1
             ' In vacuum every motor force and current limit below is halved.
             If chkVacuum.Checked = True Then
@@ -321,60 +320,60 @@ Partial Public Class LM_Size
             End If
 
             ' Every limit check here is strict, so a value exactly at its limit fails.
-            If Force < (DG.Rows(1).Cells(I).Value) * Derating Then
-                DG.Rows(18).Cells(I).Value = "OK"
-                DG.Rows(18).Cells(I).Style.BackColor = Color.Aqua
+            If Force < (DG.Rows(資料屬性.PeakForce).Cells(I).Value) * Derating Then
+                DG.Rows(資料屬性.Result_PeakForce).Cells(I).Value = "OK"
+                DG.Rows(資料屬性.Result_PeakForce).Cells(I).Style.BackColor = Color.Aqua
             Else
-                DG.Rows(18).Cells(I).Value = "NG"
-                DG.Rows(18).Cells(I).Style.BackColor = Color.Red
-                DG.Rows(23).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_PeakForce).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_PeakForce).Cells(I).Style.BackColor = Color.Red
+                DG.Rows(資料屬性.Result).Cells(I).Value = "NG"
             End If
 
-            If ContF < DG.Rows(2).Cells(I).Value * Derating Then
-                DG.Rows(19).Cells(I).Value = "OK"
-                DG.Rows(19).Cells(I).Style.BackColor = Color.Aqua
+            If ContF < DG.Rows(資料屬性.ContinuousForce).Cells(I).Value * Derating Then
+                DG.Rows(資料屬性.Result_ContForce).Cells(I).Value = "OK"
+                DG.Rows(資料屬性.Result_ContForce).Cells(I).Style.BackColor = Color.Aqua
             Else
-                DG.Rows(19).Cells(I).Value = "NG"
-                DG.Rows(19).Cells(I).Style.BackColor = Color.Red
-                DG.Rows(23).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_ContForce).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_ContForce).Cells(I).Style.BackColor = Color.Red
+                DG.Rows(資料屬性.Result).Cells(I).Value = "NG"
             End If
 
-            If (DriveMaxI > DG.Rows(15).Cells(I).Value) AndAlso (DG.Rows(15).Cells(I).Value <= DG.Rows(3).Cells(I).Value * Derating) Then
-                DG.Rows(20).Cells(I).Value = "OK"
-                DG.Rows(20).Cells(I).Style.BackColor = Color.Aqua
+            If (DriveMaxI > DG.Rows(資料屬性.Req_PeakCur).Cells(I).Value) AndAlso (DG.Rows(資料屬性.Req_PeakCur).Cells(I).Value <= DG.Rows(資料屬性.PeakCurrent).Cells(I).Value * Derating) Then
+                DG.Rows(資料屬性.Result_PeakCur).Cells(I).Value = "OK"
+                DG.Rows(資料屬性.Result_PeakCur).Cells(I).Style.BackColor = Color.Aqua
             Else
-                DG.Rows(20).Cells(I).Value = "NG"
-                DG.Rows(20).Cells(I).Style.BackColor = Color.Red
-                DG.Rows(23).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_PeakCur).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_PeakCur).Cells(I).Style.BackColor = Color.Red
+                DG.Rows(資料屬性.Result).Cells(I).Value = "NG"
             End If
 
-            If (DriveContI > DG.Rows(16).Cells(I).Value) AndAlso (DG.Rows(16).Cells(I).Value <= DG.Rows(4).Cells(I).Value * Derating) Then
-                DG.Rows(21).Cells(I).Value = "OK"
-                DG.Rows(21).Cells(I).Style.BackColor = Color.Aqua
+            If (DriveContI > DG.Rows(資料屬性.Req_ContCur).Cells(I).Value) AndAlso (DG.Rows(資料屬性.Req_ContCur).Cells(I).Value <= DG.Rows(資料屬性.ContinuousCurrent).Cells(I).Value * Derating) Then
+                DG.Rows(資料屬性.Result_ContCur).Cells(I).Value = "OK"
+                DG.Rows(資料屬性.Result_ContCur).Cells(I).Style.BackColor = Color.Aqua
             Else
-                DG.Rows(21).Cells(I).Value = "NG"
-                DG.Rows(21).Cells(I).Style.BackColor = Color.Red
-                DG.Rows(23).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_ContCur).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_ContCur).Cells(I).Style.BackColor = Color.Red
+                DG.Rows(資料屬性.Result).Cells(I).Value = "NG"
             End If
 
-            If DriveV > DG.Rows(17).Cells(I).Value Then
-                DG.Rows(22).Cells(I).Value = "OK"
-                DG.Rows(22).Cells(I).Style.BackColor = Color.Aqua
+            If DriveV > DG.Rows(資料屬性.Req_Voltage).Cells(I).Value Then
+                DG.Rows(資料屬性.Result_Voltage).Cells(I).Value = "OK"
+                DG.Rows(資料屬性.Result_Voltage).Cells(I).Style.BackColor = Color.Aqua
             Else
-                DG.Rows(22).Cells(I).Value = "NG"
-                DG.Rows(22).Cells(I).Style.BackColor = Color.Red
-                DG.Rows(23).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_Voltage).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_Voltage).Cells(I).Style.BackColor = Color.Red
+                DG.Rows(資料屬性.Result).Cells(I).Value = "NG"
             End If
 
             ' Temperature is only estimated for columns that passed every check.
-            If DG.Rows(23).Cells(I).Value = "NG" Then
-                DG.Rows(14).Cells(I).Value = "-"
-                DG.Rows(14).Cells(I).Style.BackColor = DG.Rows(11).Cells(I).Style.BackColor
+            If DG.Rows(資料屬性.Result).Cells(I).Value = "NG" Then
+                DG.Rows(資料屬性.Temperature).Cells(I).Value = "-"
+                DG.Rows(資料屬性.Temperature).Cells(I).Style.BackColor = DG.Rows(資料屬性.PolePitch).Cells(I).Style.BackColor
             Else
                 Dim At As Single = txtAmbTemp.Text
                 Dim CI As Single = Inertia
-                Dim VR As Single = DG.Rows(12).Cells(I).Value
-                Dim Av As Single = DG.Rows(5).Cells(I).Value
+                Dim VR As Single = DG.Rows(資料屬性.ThermalResistant).Cells(I).Value
+                Dim Av As Single = DG.Rows(資料屬性.ForceConstant).Cells(I).Value
                 Dim DesCF As Single = ContF / SafetyFactor(TabS.SelectedIndex).Text
 
                 Dim Tm As Single = 0
@@ -383,8 +382,8 @@ Partial Public Class LM_Size
                     ' DG_IR results get a fixed 4 added.
                     Tm += 4
                 End If
-                DG.Rows(14).Cells(I).Value = Math.Round(Tm, 1)
-                DG.Rows(14).Cells(I).Style.BackColor = Color.FromArgb(255, 245, 150)
+                DG.Rows(資料屬性.Temperature).Cells(I).Value = Math.Round(Tm, 1)
+                DG.Rows(資料屬性.Temperature).Cells(I).Style.BackColor = Color.FromArgb(255, 245, 150)
             End If
         Next
         ShowOK_NG(DG)
@@ -396,44 +395,44 @@ Partial Public Class LM_Size
             Derating = 0.5
         End If
         For I = 1 To DG.ColumnCount - 1
-            ' Motor force checks in rows 18 and 19 do not depend on drive inputs, so they are kept
+            ' Motor force checks (Result_PeakForce, Result_ContForce) do not depend on drive inputs, so they are kept
             ' and only the drive checks are redone.
-            If DG.Rows(18).Cells(I).Value = "NG" Then
-                DG.Rows(23).Cells(I).Value = "NG"
-            ElseIf DG.Rows(19).Cells(I).Value = "NG" Then
-                DG.Rows(23).Cells(I).Value = "NG"
+            If DG.Rows(資料屬性.Result_PeakForce).Cells(I).Value = "NG" Then
+                DG.Rows(資料屬性.Result).Cells(I).Value = "NG"
+            ElseIf DG.Rows(資料屬性.Result_ContForce).Cells(I).Value = "NG" Then
+                DG.Rows(資料屬性.Result).Cells(I).Value = "NG"
             Else
-                DG.Rows(23).Cells(I).Value = "OK"
+                DG.Rows(資料屬性.Result).Cells(I).Value = "OK"
             End If
 
             ' Current per drive is motor current times motors on this tab over the drive count;
             ' e.g. 3 A, 2 motors and 1 drive need more than 6 A. The motor's own rating still
             ' holds, as in CompareMotor.
-            If DriveMaxI > (DG.Rows(15).Cells(I).Value * MotorNumber(TabControl1.SelectedIndex).Text) / txtNoD.Text AndAlso DG.Rows(15).Cells(I).Value <= DG.Rows(3).Cells(I).Value * Derating Then
-                DG.Rows(20).Cells(I).Value = "OK"
-                DG.Rows(20).Cells(I).Style.BackColor = Color.Aqua
+            If DriveMaxI > (DG.Rows(資料屬性.Req_PeakCur).Cells(I).Value * MotorNumber(TabControl1.SelectedIndex).Text) / txtNoD.Text AndAlso DG.Rows(資料屬性.Req_PeakCur).Cells(I).Value <= DG.Rows(資料屬性.PeakCurrent).Cells(I).Value * Derating Then
+                DG.Rows(資料屬性.Result_PeakCur).Cells(I).Value = "OK"
+                DG.Rows(資料屬性.Result_PeakCur).Cells(I).Style.BackColor = Color.Aqua
             Else
-                DG.Rows(20).Cells(I).Value = "NG"
-                DG.Rows(20).Cells(I).Style.BackColor = Color.Red
-                DG.Rows(23).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_PeakCur).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_PeakCur).Cells(I).Style.BackColor = Color.Red
+                DG.Rows(資料屬性.Result).Cells(I).Value = "NG"
             End If
 
-            If DriveContI > (DG.Rows(16).Cells(I).Value * MotorNumber(TabControl1.SelectedIndex).Text) / txtNoD.Text AndAlso DG.Rows(16).Cells(I).Value <= DG.Rows(4).Cells(I).Value * Derating Then
-                DG.Rows(21).Cells(I).Value = "OK"
-                DG.Rows(21).Cells(I).Style.BackColor = Color.Aqua
+            If DriveContI > (DG.Rows(資料屬性.Req_ContCur).Cells(I).Value * MotorNumber(TabControl1.SelectedIndex).Text) / txtNoD.Text AndAlso DG.Rows(資料屬性.Req_ContCur).Cells(I).Value <= DG.Rows(資料屬性.ContinuousCurrent).Cells(I).Value * Derating Then
+                DG.Rows(資料屬性.Result_ContCur).Cells(I).Value = "OK"
+                DG.Rows(資料屬性.Result_ContCur).Cells(I).Style.BackColor = Color.Aqua
             Else
-                DG.Rows(21).Cells(I).Value = "NG"
-                DG.Rows(21).Cells(I).Style.BackColor = Color.Red
-                DG.Rows(23).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_ContCur).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_ContCur).Cells(I).Style.BackColor = Color.Red
+                DG.Rows(資料屬性.Result).Cells(I).Value = "NG"
             End If
 
-            If DriveV > DG.Rows(17).Cells(I).Value Then
-                DG.Rows(22).Cells(I).Value = "OK"
-                DG.Rows(22).Cells(I).Style.BackColor = Color.Aqua
+            If DriveV > DG.Rows(資料屬性.Req_Voltage).Cells(I).Value Then
+                DG.Rows(資料屬性.Result_Voltage).Cells(I).Value = "OK"
+                DG.Rows(資料屬性.Result_Voltage).Cells(I).Style.BackColor = Color.Aqua
             Else
-                DG.Rows(22).Cells(I).Value = "NG"
-                DG.Rows(22).Cells(I).Style.BackColor = Color.Red
-                DG.Rows(23).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_Voltage).Cells(I).Value = "NG"
+                DG.Rows(資料屬性.Result_Voltage).Cells(I).Style.BackColor = Color.Red
+                DG.Rows(資料屬性.Result).Cells(I).Value = "NG"
             End If
         Next
         ShowOK_NG(DG)

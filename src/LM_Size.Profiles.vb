@@ -13,11 +13,11 @@ Partial Public Class LM_Size
         DG.Columns.Add("1", " ")
         DG.Columns(DG.Columns.Count - 1).DefaultCellStyle.BackColor = Color.Gold
 
-        For Num As MotorData.MotorName = MotorData.MotorName.CA2_55 To 56
+        For Num As MotorData.MotorName = MotorData.MotorName.CA2_55 To MotorData.MotorName.CC6_124
             If Not IsNothing(MD.MotorTable(Num).Name) Then
                 Dim DA_Name As String = MD.MotorTable(Num).Name
 
-                For I_Part As MotorData.WidingType = MotorData.WidingType.W1 To 7
+                For I_Part As MotorData.WidingType = MotorData.WidingType.W1 To MotorData.WidingType.D
                     ' Only windings with a WType get a column, and every Data list gains exactly
                     ' one entry per column, which keeps rows and columns aligned.
                     If Not IsNothing(MD.MotorTable(Num).Wind(I_Part).WType) Then
@@ -47,27 +47,27 @@ Partial Public Class LM_Size
 
         ' Rows are added in 資料屬性 order, and ClearDG_Result removes rows by 資料屬性 index, so the two
         ' must keep the same order.
-        For I As 資料屬性 = 資料屬性.Winding To 25
+        For I As 資料屬性 = 資料屬性.Winding To 資料屬性.Min_Resist
             DG.Rows.Add(Data(I).ToArray)
         Next
     End Sub
 
     Private Sub ClearDG_Result(ByRef DG As DataGridView)
-        ' An empty row 23 means no comparison has been written yet, so there is nothing to clear.
-        If DG.Rows(23).Cells(1).Value = Nothing Then Exit Sub
+        ' An empty Result row means no comparison has been written yet, so there is nothing to clear.
+        If DG.Rows(資料屬性.Result).Cells(1).Value = Nothing Then Exit Sub
 
         ' Rows are removed from the highest index down so each RemoveAt hits its intended row;
         ' going upward would shift later rows into the freed slots.
-        For j As 資料屬性 = 資料屬性.Min_Resist To 14 Step -1
+        For j As 資料屬性 = 資料屬性.Min_Resist To 資料屬性.Temperature Step -1
             DG.Rows.RemoveAt(j)
         Next
 
         ' The re-added rows hold only their labels from 資料屬性表.
-        For j As 資料屬性 = 資料屬性.Temperature To 25
+        For j As 資料屬性 = 資料屬性.Temperature To 資料屬性.Min_Resist
             DG.Rows.Add(資料屬性表(j))
         Next
 
-        ' The new rows start visible, so the password-dependent visibility of rows 15 to 22 is
+        ' The new rows start visible, so the password-dependent visibility of rows Req_PeakCur to Result_Voltage is
         ' applied again.
         MasterMode(UserPassWord)
     End Sub
@@ -76,13 +76,13 @@ Partial Public Class LM_Size
         UserPassWord = PassWord
         '判斷檢查碼
         If String.Equals(PassWord, SuprePassWord) Then
-            For m As Integer = 15 To 22
+            For m As Integer = 資料屬性.Req_PeakCur To 資料屬性.Result_Voltage
                 DG_IL.Rows(m).Visible = True
                 DG_IR.Rows(m).Visible = True
                 Tool_DataBase.Visible = True
             Next
         Else
-            For m As Integer = 15 To 22
+            For m As Integer = 資料屬性.Req_PeakCur To 資料屬性.Result_Voltage
                 DG_IL.Rows(m).Visible = False
                 DG_IR.Rows(m).Visible = False
                 Tool_DataBase.Visible = False

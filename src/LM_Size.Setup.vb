@@ -42,7 +42,7 @@ Partial Public Class LM_Size
         For i As Integer = 0 To Row.Count - 1
             Row(i) = New List(Of String)
         Next
-        For i As 資料屬性 = 資料屬性.Winding To 25
+        For i As 資料屬性 = 資料屬性.Winding To 資料屬性.Min_Resist
             Row(i).Add(資料屬性表(i))
         Next
     End Sub
@@ -126,7 +126,7 @@ Partial Public Class LM_Size
 
 #Region "Diaplay data Form Define"
     Private Sub ADD_DG(ByRef DG As DataGridView, ByVal MotorType As String, ByVal ShowAttractionForce As Boolean, ByVal ShowPeakCurrentInLinearRange As Boolean)
-        ' Holds 31 lists, but only rows 0 to 25 are filled and added to the grid.
+        ' Holds 31 lists, but only rows Winding to Min_Resist are filled and added to the grid.
         Dim Row(30) As List(Of String)    '[Row][Column]
         Set_RowHeader(Row)
         DG.Columns.Add("1", " ")
@@ -151,68 +151,68 @@ Partial Public Class LM_Size
                     PreMotor = Mdata.Name
                 End If
                 If C_color = -1 Then DG.Columns(DG.Columns.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
-                Row(0).Add(Mdata.WType)
-                Row(1).Add(Mdata.PeakForce)
-                Row(2).Add(Mdata.ContForce)
-                Row(3).Add(Mdata.PeakCur)
-                Row(4).Add(Mdata.ConCur)
+                Row(資料屬性.Winding).Add(Mdata.WType)
+                Row(資料屬性.PeakForce).Add(Mdata.PeakForce)
+                Row(資料屬性.ContinuousForce).Add(Mdata.ContForce)
+                Row(資料屬性.PeakCurrent).Add(Mdata.PeakCur)
+                Row(資料屬性.ContinuousCurrent).Add(Mdata.ConCur)
                 ' The force constant is derived as continuous force over continuous current,
                 ' rounded to one decimal, e.g. 100 N over 2.5 Apk gives 40.0 N/Apk.
-                Row(5).Add(Math.Round(CDbl(Mdata.ContForce / Mdata.ConCur), 1))
-                Row(7).Add(Mdata.Resistant)
-                Row(8).Add(Mdata.Induct)
-                Row(9).Add(Mdata.BEMF)
-                Row(10).Add(Mdata.MotorWight)
-                Row(11).Add(Mdata.PolePitch)
-                Row(12).Add(Mdata.ThermalResistant)
-                ' Rows 13 and 6 only get cells when their flag is set, and are hidden below
-                ' otherwise, so the row can stay shorter than the others.
-                If ShowAttractionForce Then Row(13).Add(Mdata.AttractionForce)
-                If ShowPeakCurrentInLinearRange Then Row(6).Add(Mdata.PeakCurrentInLinearRange)
+                Row(資料屬性.ForceConstant).Add(Math.Round(CDbl(Mdata.ContForce / Mdata.ConCur), 1))
+                Row(資料屬性.Resist).Add(Mdata.Resistant)
+                Row(資料屬性.Induct).Add(Mdata.Induct)
+                Row(資料屬性.BEMF).Add(Mdata.BEMF)
+                Row(資料屬性.Mass).Add(Mdata.MotorWight)
+                Row(資料屬性.PolePitch).Add(Mdata.PolePitch)
+                Row(資料屬性.ThermalResistant).Add(Mdata.ThermalResistant)
+                ' AttractionForce and PeakCurrentInLinearRange get cells only when their flag is
+                ' set, and are hidden below otherwise, so those rows can stay shorter than the others.
+                If ShowAttractionForce Then Row(資料屬性.AttractionForce).Add(Mdata.AttractionForce)
+                If ShowPeakCurrentInLinearRange Then Row(資料屬性.PeakCurrentInLinearRange).Add(Mdata.PeakCurrentInLinearRange)
             End If
         Next
-        For i As 資料屬性 = 資料屬性.Winding To 25
+        For i As 資料屬性 = 資料屬性.Winding To 資料屬性.Min_Resist
             DG.Rows.Add(Row(i).ToArray)
         Next
-        ' Rows 13 and 6 exist because all 26 rows are added above, even those that hold only a
+        ' Both rows exist because all 26 rows are added above, even those that hold only a
         ' caption.
-        DG.Rows(13).Visible = ShowAttractionForce
-        DG.Rows(6).Visible = ShowPeakCurrentInLinearRange
+        DG.Rows(資料屬性.AttractionForce).Visible = ShowAttractionForce
+        DG.Rows(資料屬性.PeakCurrentInLinearRange).Visible = ShowPeakCurrentInLinearRange
     End Sub
     Private Sub ADD_DG_IL(ByRef DG As DataGridView)
         Dim Row(30) As List(Of String)    '[Row][Column]
         Set_RowHeader(Row)
         DG.Columns.Add("1", " ")
         DG.Columns(DG.Columns.Count - 1).DefaultCellStyle.BackColor = Color.Gold
-        For i As MotorData.MotorName = MotorData.MotorName.PM2 To 27
+        For i As MotorData.MotorName = MotorData.MotorName.PM2 To MotorData.MotorName.PDL8
             If Not IsNothing(MD.MotorTable(i).Name) Then
                 Dim ColumnHeader As String = MD.MotorTable(i).Name
-                For j As MotorData.WidingType = MotorData.WidingType.W1 To 7
+                For j As MotorData.WidingType = MotorData.WidingType.W1 To MotorData.WidingType.D
                     If Not IsNothing(MD.MotorTable(i).Wind(j).WType) Then
                         DG.Columns.Add(ColumnHeader & MD.WidingStr(j), ColumnHeader)
                         DG.Columns(DG.Columns.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
                         If i Mod 2 = 0 Then DG.Columns(DG.Columns.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
-                        Row(0).Add(MD.WidingStr(j))
-                        Row(1).Add(MD.MotorTable(i).PeakForce)
-                        Row(2).Add(MD.MotorTable(i).ContForce)
-                        Row(3).Add(MD.MotorTable(i).Wind(j).PeakCur)
-                        Row(4).Add(MD.MotorTable(i).Wind(j).ConCur)
-                        Row(5).Add(Math.Round(CDbl(MD.MotorTable(i).ContForce / MD.MotorTable(i).Wind(j).ConCur), 1))
-                        Row(7).Add(MD.MotorTable(i).Wind(j).Resistant)
-                        Row(8).Add(MD.MotorTable(i).Wind(j).Induct)
-                        Row(9).Add(MD.MotorTable(i).Wind(j).BEMF)
-                        Row(10).Add(MD.MotorTable(i).MotorWight)
-                        Row(11).Add(MD.MotorTable(i).PolePitch)
-                        Row(12).Add(MD.MotorTable(i).ThermalResistant)
+                        Row(資料屬性.Winding).Add(MD.WidingStr(j))
+                        Row(資料屬性.PeakForce).Add(MD.MotorTable(i).PeakForce)
+                        Row(資料屬性.ContinuousForce).Add(MD.MotorTable(i).ContForce)
+                        Row(資料屬性.PeakCurrent).Add(MD.MotorTable(i).Wind(j).PeakCur)
+                        Row(資料屬性.ContinuousCurrent).Add(MD.MotorTable(i).Wind(j).ConCur)
+                        Row(資料屬性.ForceConstant).Add(Math.Round(CDbl(MD.MotorTable(i).ContForce / MD.MotorTable(i).Wind(j).ConCur), 1))
+                        Row(資料屬性.Resist).Add(MD.MotorTable(i).Wind(j).Resistant)
+                        Row(資料屬性.Induct).Add(MD.MotorTable(i).Wind(j).Induct)
+                        Row(資料屬性.BEMF).Add(MD.MotorTable(i).Wind(j).BEMF)
+                        Row(資料屬性.Mass).Add(MD.MotorTable(i).MotorWight)
+                        Row(資料屬性.PolePitch).Add(MD.MotorTable(i).PolePitch)
+                        Row(資料屬性.ThermalResistant).Add(MD.MotorTable(i).ThermalResistant)
                     End If
                 Next
             End If
         Next
-        For i As 資料屬性 = 資料屬性.Winding To 25
+        For i As 資料屬性 = 資料屬性.Winding To 資料屬性.Min_Resist
             DG.Rows.Add(Row(i).ToArray)
         Next
-        DG.Rows(13).Visible = False
-        DG.Rows(6).Visible = False
+        DG.Rows(資料屬性.AttractionForce).Visible = False
+        DG.Rows(資料屬性.PeakCurrentInLinearRange).Visible = False
     End Sub
 #End Region
 
