@@ -14,26 +14,26 @@ Partial Public Class LM_Size
         End If
         Dim MVT As Single = 2 * AccT + CT_
         Dim MF As Single = (Load * Acc_ + Friction) * Safety / NoF
-        Dim AccF As Single
-        Dim CF As Single
+        Dim ContF As Single
+        Dim CycT As Single
         Dim SumOfF12 As Single = ((Load * Acc_ + Friction) ^ 2) * AccT
         ' Friction adds while accelerating and subtracts while braking; the dwell adds no force
         ' but its time is still in the divisor below.
         Dim SumOfF23 As Single = ((Load * Acc_ - Friction) ^ 2) * AccT
         Dim SumOfF34 As Single = (Friction ^ 2) * CT_
         Dim RMSF As Single = Math.Sqrt((SumOfF12 + SumOfF23 + SumOfF34) / (MVT + DT))
-        AccF = RMSF * Safety / NoF
+        ContF = RMSF * Safety / NoF
         ' Cycle time counts the move and the dwell in both directions.
-        CF = 2 * (MVT + DT)
-        Dim checkLen As Single = MaxV * CT_
-        C2_Res_CS.Text = Math.Round(checkLen, 小數點)
+        CycT = 2 * (MVT + DT)
+        Dim CruiseS As Single = MaxV * CT_
+        C2_Res_CS.Text = Math.Round(CruiseS, 小數點)
         C2_Res_CT.Text = Math.Round(CT_, 小數點)
         C2_Res_Acc.Text = Math.Round(Acc_, 小數點)
         C2_Res_MVT.Text = Math.Round(MVT, 小數點)
         C2_Res_MaxF.Text = Math.Round(MF, 小數點)
 
-        C2_Res_ContF.Text = Math.Round(AccF, 小數點)
-        C2_Res_CycT.Text = Math.Round(CF, 小數點)
+        C2_Res_ContF.Text = Math.Round(ContF, 小數點)
+        C2_Res_CycT.Text = Math.Round(CycT, 小數點)
         SafetyToDivid = Safety
         Return True
     End Function
@@ -58,13 +58,8 @@ Partial Public Class LM_Size
             Else
                 TxtLim.TextWhite(V1_Panel)
             End If
-            Dim lo As Single = V1_ML.Text
-            Dim St As Single = V1_MS.Text
-            Dim DwelT As Single = V1_MDT.Text
-            Dim CT As Single = V1_MCT.Text
-            Dim Angle As Single = V1_MAngle.Text
             ' Cal_V1 must run first: the plot and the motor checks read the result boxes it fills.
-            Cal_V1(lo, St, DwelT, CT, Angle, V1_MSF.Text, V1_MFF.Text, V1_MNof.Text, 小數點位數)
+            Cal_V1(V1_ML.Text, V1_MS.Text, V1_MDT.Text, V1_MCT.Text, V1_MAngle.Text, V1_MSF.Text, V1_MFF.Text, V1_MNof.Text, 小數點位數)
 
             Plot_PTP(V1_Chart, V1_MS.Text, V1_MDT.Text, V1_Res_MVT.Text)
             CompareMotor(DG_IL, V1_Res_MaxF.Text, V1_Res_ContF.Text, V1_Res_MaxV.Text, txtDVP.Text, txtDPC.Text, txtDRC.Text, 小數點位數)
@@ -234,15 +229,15 @@ Partial Public Class LM_Size
         Dim AccT As Single = AT
         Dim Force As Single = MF
         Dim BaseSpeed As Single = MS
-        Dim Tf, AvgCF, AvgCom_F As Single
+        Dim MotorR, Kf, Cur As Single
         For I = 1 To DG.ColumnCount - 1
-            Tf = DG.Rows(資料屬性.Resist).Cells(I).Value
-            AvgCF = DG.Rows(資料屬性.ForceConstant).Cells(I).Value
+            MotorR = DG.Rows(資料屬性.Resist).Cells(I).Value
+            Kf = DG.Rows(資料屬性.ForceConstant).Cells(I).Value
             ' This is the same current as MaxI in CompareMotor, with the safety factor taken back
             ' out.
-            AvgCom_F = Force / AvgCF / saftyFactor
+            Cur = Force / Kf / saftyFactor
             AllQerg = 0.5 * load * BaseSpeed ^ 2
-            EleQloss = 0.75 * Tf * AvgCom_F ^ 2 * AccT
+            EleQloss = 0.75 * MotorR * Cur ^ 2 * AccT
             ' The 10^-6 factor means DCInduct is entered in micro-units; the energy is half of it
             ' times the rise from DriveV squared to AV squared.
             MechanismE = DCInduct * 10 ^ (-6) * (AV ^ 2 - DriveV ^ 2) / 2
@@ -275,40 +270,39 @@ Partial Public Class LM_Size
         Dim Force As Single = MF
         Dim ContF As Single = CF
         Dim MaxSpeed As Single = MS
-        Dim MaxF As Single
+        Dim Kf As Single
         Dim Pitch As Single
-        Dim Inertia As Single
+        Dim R As Single
         Dim MaxI As Single
-        Dim TL As Single
-        Dim SL As Single
+        Dim Ke As Single
+        Dim Lmh As Single
         Dim ML As Single
         Dim CL As Single
         Dim MotorEMF As Single
-        Dim TabS As TabControl = TabControl1
         For I = 1 To DG.ColumnCount - 1
-            MaxF = DG.Rows(資料屬性.ForceConstant).Cells(I).Value '馬達力
-            SL = DG.Rows(資料屬性.Induct).Cells(I).Value
-            Inertia = DG.Rows(資料屬性.Resist).Cells(I).Value
-            TL = DG.Rows(資料屬性.BEMF).Cells(I).Value
+            Kf = DG.Rows(資料屬性.ForceConstant).Cells(I).Value '馬達力
+            Lmh = DG.Rows(資料屬性.Induct).Cells(I).Value
+            R = DG.Rows(資料屬性.Resist).Cells(I).Value
+            Ke = DG.Rows(資料屬性.BEMF).Cells(I).Value
             Pitch = DG.Rows(資料屬性.PolePitch).Cells(I).Value
-            MaxI = Force / MaxF '需求最大電流
+            MaxI = Force / Kf '需求最大電流
             If DG.Name = DG_IR.Name Then
                 If MaxI > DG.Rows(資料屬性.PeakCurrentInLinearRange).Cells(I).Value Then
                     ' For DG_IR, above the linear-range current the force constant is no longer used;
                     ' current comes from the slope between the continuous point (force and current) and
                     ' the peak point.
-                    MaxI = Res_MaxF(TabS.SelectedIndex).Text / ((DG.Rows(資料屬性.PeakForce).Cells(I).Value - DG.Rows(資料屬性.ContinuousForce).Cells(I).Value) / (DG.Rows(資料屬性.PeakCurrent).Cells(I).Value - DG.Rows(資料屬性.ContinuousCurrent).Cells(I).Value))
+                    MaxI = Res_MaxF(TabControl1.SelectedIndex).Text / ((DG.Rows(資料屬性.PeakForce).Cells(I).Value - DG.Rows(資料屬性.ContinuousForce).Cells(I).Value) / (DG.Rows(資料屬性.PeakCurrent).Cells(I).Value - DG.Rows(資料屬性.ContinuousCurrent).Cells(I).Value))
                 End If
             End If
-            ML = MaxI * Inertia / 2 * Math.Sqrt(3)
-            CL = MaxSpeed * TL
-            MotorEMF = (2 * Math.PI * SL) / 2 * Math.Sqrt(3) * MaxI * MaxSpeed / Pitch
+            ML = MaxI * R / 2 * Math.Sqrt(3)
+            CL = MaxSpeed * Ke
+            MotorEMF = (2 * Math.PI * Lmh) / 2 * Math.Sqrt(3) * MaxI * MaxSpeed / Pitch
             ' Resistive plus inductive drop and back-EMF are added as vectors, then given a 30%
             ' margin.
             Dim RequiredVoltage As Single = Math.Sqrt(((ML + CL) ^ 2) + (MotorEMF ^ 2)) * 1.3
             DG.Rows(資料屬性.Req_PeakCur).Cells(I).Value = Math.Round(MaxI, 1)
             ' The continuous current is found with the same force constant as the peak current.
-            DG.Rows(資料屬性.Req_ContCur).Cells(I).Value = Math.Round(ContF / MaxF, 1)
+            DG.Rows(資料屬性.Req_ContCur).Cells(I).Value = Math.Round(ContF / Kf, 1)
             DG.Rows(資料屬性.Req_Voltage).Cells(I).Value = Math.Ceiling(RequiredVoltage)
             ' Result starts as OK and any failed check below sets it to NG, so it ends as the AND
             ' of the five Result_ rows.
@@ -371,13 +365,10 @@ Partial Public Class LM_Size
                 DG.Rows(資料屬性.Temperature).Cells(I).Style.BackColor = DG.Rows(資料屬性.PolePitch).Cells(I).Style.BackColor
             Else
                 Dim At As Single = txtAmbTemp.Text
-                Dim CI As Single = Inertia
                 Dim VR As Single = DG.Rows(資料屬性.ThermalResistant).Cells(I).Value
-                Dim Av As Single = DG.Rows(資料屬性.ForceConstant).Cells(I).Value
-                Dim DesCF As Single = ContF / SafetyFactor(TabS.SelectedIndex).Text
+                Dim DesCF As Single = ContF / SafetyFactor(TabControl1.SelectedIndex).Text
 
-                Dim Tm As Single = 0
-                Tm = 0.75 * CI * ((DesCF / Av) ^ 2) / ((1 / VR) - (0.75 * CI * (((DesCF / Av) ^ 2) * 0.393 / 110))) + At
+                Dim Tm As Single = 0.75 * R * ((DesCF / Kf) ^ 2) / ((1 / VR) - (0.75 * R * (((DesCF / Kf) ^ 2) * 0.393 / 110))) + At
                 If DG.Name = DG_IR.Name Then
                     ' DG_IR results get a fixed 4 added.
                     Tm += 4
