@@ -151,23 +151,23 @@ Partial Public Class LM_Size
 
     Private Sub TabKeyPressTrigger()
         ' Reruns the selected tab's key-press handler with an Enter key and a throwaway TextBox
-        ' holding "1" as sender. Case numbers follow the tab order.
+        ' holding "1" as sender. 運動條件 follows the tab order.
         Dim e As New System.Windows.Forms.KeyPressEventArgs(ChrW(Keys.Enter))
         Dim Txt As New TextBox
         Txt.Text = "1"
 
         Select Case TabControl1.SelectedIndex
-            Case 0
+            Case 運動條件.PTP1
                 PTP1_KeyPress(Txt, e)
-            Case 1
+            Case 運動條件.PTP2
                 P2_MS_KeyPress(Txt, e)
-            Case 2
+            Case 運動條件.PTP3
                 P3_MS_KeyPress(Txt, e)
-            Case 3
+            Case 運動條件.Cur1
                 C1_MS_KeyPress(Txt, e)
-            Case 4
+            Case 運動條件.Cur2
                 C2_MS_KeyPress(Txt, e)
-            Case 5
+            Case 運動條件.Ver
                 V1_MS_KeyPress(Txt, e)
         End Select
 

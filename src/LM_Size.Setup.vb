@@ -21,7 +21,7 @@ Partial Public Class LM_Size
             For i As Integer = 0 To Lang_Select.Count - 1
                 If i <> Chk_now.Tag Then
                     ' Unchecking the other items raises this handler again for each of them with
-                    ' Checked False, which falls into the empty Else branch.
+                    ' Checked False, which does nothing.
                     Lang_Select(i).Checked = False
                     Lang_Select(i).Enabled = True
                 End If
@@ -30,7 +30,6 @@ Partial Public Class LM_Size
             ' item's Tag must match its position in langList.
             ChangeUILanguage(langList(Chk_now.Tag), Me)
             main.Lang_now = Chk_now.Tag
-        Else
         End If
     End Sub
 
