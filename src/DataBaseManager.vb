@@ -51,7 +51,7 @@ Public Class DataBaseManager
     Private Sub Save_Click(sender As Object, e As EventArgs) Handles Button2.Click
         svd_savePath.ShowDialog()
     End Sub
-    Private Sub ofd_savepath_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles svd_savePath.FileOk
+    Private Sub svd_savePath_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles svd_savePath.FileOk
         Dim dialog As SaveFileDialog = DirectCast(sender, SaveFileDialog)
         Dim FilePath As String = dialog.FileName
         If FilePath <> "" Then
@@ -72,9 +72,9 @@ Public Class DataBaseManager
         Dim dialog As OpenFileDialog = DirectCast(sender, OpenFileDialog)
         Dim FilePath As String = dialog.FileName
         If FilePath <> "" Then
-            Dim MID As String = IO.Path.GetExtension(FilePath)
+            Dim Extension As String = IO.Path.GetExtension(FilePath)
             ' Files with any other extension are ignored without a message.
-            If MID.ToUpper = ".TXT" Then
+            If Extension.ToUpper = ".TXT" Then
                 Try
                     Dim inAddList As List(Of MotorData.MotorData2) = Get_MotorData_FormFile(FilePath)
                     ' Items added to the BindingList show in the grid at once, because the grid is
@@ -169,12 +169,6 @@ Public Class DataBaseManager
         ' start cell need not itself be selected.
         Dim startCell As DataGridViewCell = GetStartingCell(DG)
 
-        Dim rowsCopied As Integer = (From x In DG.SelectedCells.OfType(Of DataGridViewCell)() _
-                                     Select x.RowIndex).Distinct().Count()
-
-        Dim colsCopied As Integer = (From x In DG.SelectedCells.OfType(Of DataGridViewCell)() _
-                                     Select x.ColumnIndex).Distinct().Count()
-
         Dim iRow As Integer = startCell.RowIndex
 
         Dim iCol As Integer = startCell.ColumnIndex
@@ -237,7 +231,7 @@ Public Class DataBaseManager
                             If IsNumeric(MSG) Then
                                 dgvCell.Value = Convert.ChangeType(MSG, dgvCell.OwningColumn.ValueType)
                             Else
-                                WrongDataFormat += "ErrorData : " & MSG.ToString & " " & vbNewLine
+                                WrongDataFormat += "ErrorData : " & MSG & " " & vbNewLine
 
                             End If
 
@@ -256,8 +250,6 @@ Public Class DataBaseManager
         'prompt messsage if copy includ error data
         If WrongDataFormat IsNot "" Then
             MessageBox.Show("輸入的資料格式不符合" & vbNewLine & WrongDataFormat)
-        Else
-
         End If
 
     End Sub
