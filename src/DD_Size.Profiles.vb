@@ -267,7 +267,7 @@ Partial Public Class DD_Size
 #Region "Vertical mode input " '-------------------------------------------------------------
 
     Private Sub V1_MS_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles V1_MCT.KeyDown, V1_MNof.KeyDown, V1_MS.KeyDown, V1_MDT.KeyDown, V1_ML.KeyDown, V1_MAngle.KeyDown, V1_MFF.KeyDown, V1_MSF.KeyDown
-        call TxtLim.Delete_KeyDown(sender, e, True)
+        Call TxtLim.Delete_KeyDown(sender, e, True)
     End Sub
 
 #End Region

@@ -111,24 +111,24 @@ Partial Public Class DD_Size
         ' Menu items fire CheckedChanged while the form is still being built, so changes are
         ' ignored until DD_Size_Load sets Ini_flag at its end.
         If Not Ini_flag Then Exit Sub
-        Dim tmp As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
-        If tmp.Checked Then
+        Dim Chk_now As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
+        If Chk_now.Checked Then
             ' The chosen language is disabled so clicking it again cannot uncheck it and leave no
             ' language selected; the others are re-enabled below.
-            tmp.Enabled = False
+            Chk_now.Enabled = False
             For i As Integer = 0 To Lang_Select.Count - 1
                 ' Each menu item's Tag must equal its index in both Lang_Select and langList.
                 ' Unchecking the others re-enters this handler, but it does nothing for an
                 ' unchecked item.
-                If i <> tmp.Tag Then
+                If i <> Chk_now.Tag Then
                     Lang_Select(i).Checked = False
                     Lang_Select(i).Enabled = True
                 End If
             Next
-            Modul.ChangeUILanguage(langList(tmp.Tag), Me)
+            Modul.ChangeUILanguage(langList(Chk_now.Tag), Me)
             ' Stored globally so the next form to open reads it into InitialLang and starts in
             ' this language.
-            main.Lang_now = tmp.Tag
+            main.Lang_now = Chk_now.Tag
         End If
     End Sub
 

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Public Class PassWord
 
     Dim TxtLim As New Text_Limit
-    Public Shadows Event ChageMode(Countdown As String)
+    Public Shadows Event ChageMode(UserPassWord As String)
     Public ControlWindow As CtrWindow
     Enum CtrWindow
         LM
