@@ -27,15 +27,15 @@ Partial Public Class DD_Size
         ' Stroke = Acc·MoveT²/4. E.g. 90° (1.5708 rad) in 0.5 s gives 25.13 rad/s², shown as 4
         ' rev/s². The peak speed, 2·Stroke/MoveT, is 6.28 rad/s, shown as 1 rev/s.
         Dim Acc As Single = 4 * Stroke / MoveT / MoveT
-        Dim MVT As Single = MoveT / 2
-        Dim F1 As Single = ((Load * Acc + Friction) ^ 2 * MVT)
-        Dim F2 As Single = ((Load * Acc - Friction) ^ 2 * MVT)
+        Dim AccT As Single = MoveT / 2
+        Dim F1 As Single = ((Load * Acc + Friction) ^ 2 * AccT)
+        Dim F2 As Single = ((Load * Acc - Friction) ^ 2 * AccT)
         ' RMS torque over one move plus its dwell. Accelerating takes load torque plus friction
         ' and decelerating takes load torque minus friction, each for half the move. The dwell
         ' adds only time. Safety scales the result and NoF divides it.
         Dim ContF As Single = ((F1 + F2) / (MoveT + DT)) ^ 0.5 * Safety / NoF
         'MoveType
-        P1_Res_AccT.Text = Math.Round(MVT, 小數點)
+        P1_Res_AccT.Text = Math.Round(AccT, 小數點)
         P1_Res_Acc.Text = Math.Round(Acc / 2 / Math.PI, 小數點)
         P1_Res_MaxV.Text = Math.Round(2 * Stroke / MoveT / 2 / Math.PI, 小數點)
         P1_Res_MaxF.Text = Math.Round((Acc * Load + Friction) * Safety / NoF, 小數點)
@@ -83,12 +83,12 @@ Partial Public Class DD_Size
         Else
             Stroke = Stroke * PI / 180
             Dim Acc As Single = 4 * Stroke / TimeT / TimeT
-            Dim MVT As Single = TimeT / 2
-            Dim F1 As Single = ((Load * Acc + Friction) ^ 2 * MVT)
-            Dim F2 As Single = ((Load * Acc - Friction) ^ 2 * MVT)
+            Dim AccT As Single = TimeT / 2
+            Dim F1 As Single = ((Load * Acc + Friction) ^ 2 * AccT)
+            Dim F2 As Single = ((Load * Acc - Friction) ^ 2 * AccT)
             Dim ContF As Single = ((F1 + F2) / (TimeT + DT)) ^ 0.5 * Safety / NoF
             'MoveType
-            P2_Res_AccT.Text = Math.Round(MVT, 小數點)
+            P2_Res_AccT.Text = Math.Round(AccT, 小數點)
             P2_Res_Acc.Text = Math.Round(Acc / 2 / Math.PI, 小數點)
             P2_Res_MaxV.Text = Math.Round(2 * Stroke / TimeT / 2 / Math.PI, 小數點)
             P2_Res_MaxF.Text = Math.Round((Acc * Load + Friction) * Safety / NoF, 小數點)
@@ -181,8 +181,8 @@ Partial Public Class DD_Size
             Return False
         End If
         Dim TCT As Single = MVT - AccT * 2              'Total Const velocity time
-        ' This is the peak speed in rad/s, Acc times AccT. It feeds MaxV and the cruise distance.
-        Dim AccTq As Single = AccT * Acc                'Acc torque
+        ' The peak speed in rad/s, which also gives the cruise distance.
+        Dim MaxV As Single = AccT * Acc
         Dim MaxTq As Single = (Load * Acc + Friction) * Safety / NoF
         Dim F1 As Single = ((Load * Acc + Friction) ^ 2 * AccT)
         Dim F2 As Single = ((Load * Acc - Friction) ^ 2 * AccT)
@@ -192,13 +192,13 @@ Partial Public Class DD_Size
         Dim ContF As Single = Fc * Safety / NoF
         Dim CycT As Single = 2 * (MVT + DT)
         ' Distance in rad covered at constant speed, shown in revolutions.
-        Dim CS As Single = AccTq * TCT
+        Dim CS As Single = MaxV * TCT
 
         'MoveType
         C1_Res_CS.Text = Math.Round(CS / 2 / Math.PI, 小數點)
         C1_Res_CT.Text = Math.Round(TCT, 小數點)
         C1_Res_AccT.Text = Math.Round(AccT, 小數點)
-        C1_Res_MaxV.Text = Math.Round(AccTq / 2 / Math.PI, 小數點)
+        C1_Res_MaxV.Text = Math.Round(MaxV / 2 / Math.PI, 小數點)
         C1_Res_MaxF.Text = Math.Round(MaxTq, 小數點)
         C1_Res_ContF.Text = Math.Round(ContF, 小數點)
         C1_Res_CycT.Text = Math.Round(CycT, 小數點)
@@ -243,7 +243,7 @@ Partial Public Class DD_Size
         ' A negative cruise time means MaxV cannot be reached within the stroke at this AccT.
         If CoT < 0 Then Return False
         Dim MVT As Single = AccT * 2 + CoT
-        Dim AccTq As Single = (Load * Acc + Friction) * Safety / NoF
+        Dim MaxTq As Single = (Load * Acc + Friction) * Safety / NoF
         Dim F1 As Single = ((Load * Acc + Friction) ^ 2 * AccT)
         Dim F2 As Single = ((Load * Acc - Friction) ^ 2 * AccT)
         Dim F3 As Single = (Friction ^ 2 * CoT)
@@ -257,7 +257,7 @@ Partial Public Class DD_Size
         C2_Res_CT.Text = Math.Round(CoT, 小數點)
         C2_Res_Acc.Text = Math.Round(Acc / 2 / Math.PI, 小數點)
         C2_Res_MVT.Text = Math.Round(MVT, 小數點)
-        C2_Res_MaxF.Text = Math.Round(AccTq, 小數點)
+        C2_Res_MaxF.Text = Math.Round(MaxTq, 小數點)
         C2_Res_ContF.Text = Math.Round(ContF, 小數點)
         C2_Res_CycT.Text = Math.Round(CycT, 小數點)
         Return True

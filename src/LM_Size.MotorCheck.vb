@@ -3,32 +3,32 @@ Partial Public Class LM_Size
     Inherits System.Windows.Forms.Form
 
     Private Function Cal_Cruise2(Load As Single, Stroke As Single, DT As Single, AccT As Single, MaxV As Single, ByRef Safety As Single, Friction As Single, NoF As UInteger, 小數點 As Integer) As Boolean
-        Dim Acc_ As Single = MaxV / AccT
+        Dim Acc As Single = MaxV / AccT
         ' Accelerating and decelerating together cover MaxV * AccT, and the rest of the stroke is
-        ' run at MaxV; e.g. Stroke 1, MaxV 1, AccT 0.2 give CT_ 0.8 and MVT 1.2.
-        Dim CT_ As Single = (Stroke - (MaxV * AccT)) / MaxV
+        ' run at MaxV; e.g. Stroke 1, MaxV 1, AccT 0.2 give CruiseT 0.8 and MVT 1.2.
+        Dim CruiseT As Single = (Stroke - (MaxV * AccT)) / MaxV
         ' A negative cruise time means the stroke is too short to reach MaxV; the caller gets
         ' False and no result box is touched.
-        If CT_ < 0 Then
+        If CruiseT < 0 Then
             Return False
         End If
-        Dim MVT As Single = 2 * AccT + CT_
-        Dim MF As Single = (Load * Acc_ + Friction) * Safety / NoF
+        Dim MVT As Single = 2 * AccT + CruiseT
+        Dim MF As Single = (Load * Acc + Friction) * Safety / NoF
         Dim ContF As Single
         Dim CycT As Single
-        Dim SumOfF12 As Single = ((Load * Acc_ + Friction) ^ 2) * AccT
+        Dim SumOfF12 As Single = ((Load * Acc + Friction) ^ 2) * AccT
         ' Friction adds while accelerating and subtracts while braking; the dwell adds no force
         ' but its time is still in the divisor below.
-        Dim SumOfF23 As Single = ((Load * Acc_ - Friction) ^ 2) * AccT
-        Dim SumOfF34 As Single = (Friction ^ 2) * CT_
+        Dim SumOfF23 As Single = ((Load * Acc - Friction) ^ 2) * AccT
+        Dim SumOfF34 As Single = (Friction ^ 2) * CruiseT
         Dim RMSF As Single = Math.Sqrt((SumOfF12 + SumOfF23 + SumOfF34) / (MVT + DT))
         ContF = RMSF * Safety / NoF
         ' Cycle time counts the move and the dwell in both directions.
         CycT = 2 * (MVT + DT)
-        Dim CruiseS As Single = MaxV * CT_
+        Dim CruiseS As Single = MaxV * CruiseT
         C2_Res_CS.Text = Math.Round(CruiseS, 小數點)
-        C2_Res_CT.Text = Math.Round(CT_, 小數點)
-        C2_Res_Acc.Text = Math.Round(Acc_, 小數點)
+        C2_Res_CT.Text = Math.Round(CruiseT, 小數點)
+        C2_Res_Acc.Text = Math.Round(Acc, 小數點)
         C2_Res_MVT.Text = Math.Round(MVT, 小數點)
         C2_Res_MaxF.Text = Math.Round(MF, 小數點)
 
@@ -77,25 +77,25 @@ Partial Public Class LM_Size
         ' A triangular profile spends half the move accelerating and covers Stroke = MaxV * AccT,
         ' so 0.3 over AccT 0.75 s needs MaxV 0.4 and Acc about 0.53.
         Dim MaxV As Single = Stroke / AccT
-        Dim Acc_ As Single = MaxV / AccT
-        Dim MF As Single = (Load * Acc_ + Friction + Load * 9.8 * Math.Sin(Angle / 180 * Math.PI)) * Safety / NoF
+        Dim Acc As Single = MaxV / AccT
+        Dim MF As Single = (Load * Acc + Friction + Load * 9.8 * Math.Sin(Angle / 180 * Math.PI)) * Safety / NoF
 
-        Dim F1 As Single = Load * Acc_ + Friction + Load * 9.8 * Math.Sin(Angle / 180 * Math.PI)
-        Dim F2 As Single = Load * Acc_ - Friction - Load * 9.8 * Math.Sin(Angle / 180 * Math.PI)
+        Dim F1 As Single = Load * Acc + Friction + Load * 9.8 * Math.Sin(Angle / 180 * Math.PI)
+        Dim F2 As Single = Load * Acc - Friction - Load * 9.8 * Math.Sin(Angle / 180 * Math.PI)
         Dim F3 As Single = Load * 9.8 * Math.Sin(Angle / 180 * 3.14) - Friction
 
 
         ' The mean square is taken over half a cycle, one stroke plus one dwell; the return stroke
         ' is treated as a mirror of it.
-        Dim MSF As Single = (((F1 ^ 2) * AccT) + ((F2 ^ 2) * AccT) + (F3 ^ 2 * DT)) / (CT / 2)
-        Dim CF_V1 As Single = Math.Sqrt(MSF) * Safety / NoF
+        Dim MeanSquareF As Single = (((F1 ^ 2) * AccT) + ((F2 ^ 2) * AccT) + (F3 ^ 2 * DT)) / (CT / 2)
+        Dim ContF As Single = Math.Sqrt(MeanSquareF) * Safety / NoF
 
         V1_Res_AccT.Text = Math.Round(AccT, 小數點)
-        V1_Res_Acc.Text = Math.Round(Acc_, 小數點)
+        V1_Res_Acc.Text = Math.Round(Acc, 小數點)
         V1_Res_MaxV.Text = Math.Round(MaxV, 小數點)
         V1_Res_MVT.Text = Math.Round(CalCT, 小數點)
         V1_Res_MaxF.Text = Math.Round(MF, 小數點)
-        V1_Res_ContF.Text = Math.Round(CF_V1, 小數點)
+        V1_Res_ContF.Text = Math.Round(ContF, 小數點)
         SafetyToDivid = Safety
     End Sub
 
