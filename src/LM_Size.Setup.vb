@@ -157,7 +157,7 @@ Partial Public Class LM_Size
                 Row(資料屬性.ContinuousCurrent).Add(Mdata.ConCur)
                 ' The force constant is derived as continuous force over continuous current,
                 ' rounded to one decimal, e.g. 100 N over 2.5 Apk gives 40.0 N/Apk.
-                Row(資料屬性.ForceConstant).Add(Math.Round(CDbl(Mdata.ContForce / Mdata.ConCur), 1))
+                Row(資料屬性.ForceConstant).Add(Math.Round(Mdata.ContForce / Mdata.ConCur, 1))
                 Row(資料屬性.Resist).Add(Mdata.Resistant)
                 Row(資料屬性.Induct).Add(Mdata.Induct)
                 Row(資料屬性.BEMF).Add(Mdata.BEMF)
@@ -196,7 +196,7 @@ Partial Public Class LM_Size
                         Row(資料屬性.ContinuousForce).Add(MD.MotorTable(i).ContForce)
                         Row(資料屬性.PeakCurrent).Add(MD.MotorTable(i).Wind(j).PeakCur)
                         Row(資料屬性.ContinuousCurrent).Add(MD.MotorTable(i).Wind(j).ConCur)
-                        Row(資料屬性.ForceConstant).Add(Math.Round(CDbl(MD.MotorTable(i).ContForce / MD.MotorTable(i).Wind(j).ConCur), 1))
+                        Row(資料屬性.ForceConstant).Add(Math.Round(MD.MotorTable(i).ContForce / MD.MotorTable(i).Wind(j).ConCur, 1))
                         Row(資料屬性.Resist).Add(MD.MotorTable(i).Wind(j).Resistant)
                         Row(資料屬性.Induct).Add(MD.MotorTable(i).Wind(j).Induct)
                         Row(資料屬性.BEMF).Add(MD.MotorTable(i).Wind(j).BEMF)
